@@ -1,0 +1,824 @@
+Imports System.Drawing
+Imports System.Drawing.Imaging
+
+Module ModuleMain
+
+
+    Public ToolBarImageSize As String
+
+    Public CaspLockKeyStatus As Boolean
+    Public NumLockKeyStatus As Boolean
+    Public InsertKeyStatus As Boolean
+
+    Public Declare Sub keybd_event Lib "user32 " (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
+    Public Declare Function GetKeyState Lib "user32 " (ByVal nVirtKey As Long) As Short
+
+    Public Const KEYSTATUS_KEYUP = 0
+    Public Const KEYSTATUS_KEYDOWN = 1
+
+
+    ' 文件对话框
+    Public FileDialogFilter As String _
+    = "所有文件(*.*)|*.*|纯文本文件(*.txt)|*.txt" _
+    & "|INI文件(*.ini)|*.ini|批处理文件(*.bat)|*.bat" _
+    & "|富文本文件(*.rtf)|*.rtf|HTML文件(*.htm;*.html)|*.htm;*.html" _
+    & "|CSS文件(*.css)|*.css|XML文件(*.xml)|*.xml"
+
+
+    ' 图片对话框
+    Public ImageDialogFilter As String _
+    = "所有图片文件(*.jpg;*.jpeg;*.gif;*.png;*.bmp)|*.jpg;*.jpeg;*.gif;*.png;*.bmp" _
+    & "|JPG图像文件(*.jpg;*.jpeg)|*.jpg;*jpeg|GIF图像文件(*.gif)|*.gif" _
+    & "|PNG图像文件(*.png)|*.png|位图图像(*.bmp)|*.bmp"
+
+    ' 新文档窗体
+    Public NewForm As New frmDoc
+
+    ' 当前 RichTextBox
+    Public ActiveRichTextBox As RichTextBox
+
+    ' 当前 MdiChildForm
+    Public ActiveMdiChildForm As Form
+
+    ' 主题风格
+    Public Const StyleOffice2003 As String = "Office2003"
+    Public Const StyleRibbon As String = "Ribbon"
+
+    ' 删除文件方式
+    Public Const DelectFileRecycleBin = "RecycleBin"
+    ''' <summary>
+    ''' These strings are compared with the DelectFileTo registry value, so changing them stops
+    ''' stored settings from matching.
+    ''' </summary>
+    Public Const DelectFilePermanently = "Permanently"
+
+    ' 文件图标样式
+    Public Const FileIconStyleClassic = "Classic"
+    Public Const FileIconStyleXP = "XP"
+
+    ' 文件打开方式
+    Public Const FileOpenStyleIntegration = "Integration"
+    Public Const FileOpenStyleExternalExceptionUseIntegeration = "ExternalExceptionUseIntegeration"
+    Public Const FileOpenStyleExternalExceptionUseExternal = "ExternalExceptionUseExternal"
+
+    Public Function GetActiveFilePath() As String
+
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ' The window title doubles as the file path. Replace drops every " *" in it and Trim
+        ' removes outer spaces, so "D:\a.txt *" gives "D:\a.txt". Also updates ActiveMdiChildForm
+        ' as a side effect.
+        Return ActiveMdiChildForm.Text.ToString().Replace(" *", "").Trim()
+    End Function
+
+    Public Function GetActiveFileExtension() As String
+
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ' Returns the whole lowercased title with the " *" marker removed, not just the extension;
+        ' callers only test it with EndsWith. Example: "D:\Notes.RTF *" gives "d:\notes.rtf".
+        Return ActiveMdiChildForm.Text.ToString().Replace(" *", "").ToLower().Trim()
+    End Function
+
+
+    Public Sub NewDoc()
+        ' OpenFile relies on this replacing NewForm with the window just created, so NewDoc must
+        ' run before NewForm.rtxMain is touched.
+        NewForm = New frmDoc
+        ' Static keeps the counter across calls for the life of the process; numbers are never
+        ' reused, and the first window is 未命名文件1.
+        Static a% : a% += 1
+        NewForm.MdiParent = frmMain
+        NewForm.Text = "未命名文件" & a%
+        NewForm.Show()
+        ' Static initialisers run only on the first call, so these two keep the first document's
+        ' box and form from then on.
+        Static DefaultRichTextBox As Object = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+
+        Static DefaultForm As Object = frmMain.ActiveMdiChild
+
+    End Sub
+
+
+    '打开文件
+    Public Sub OpenFile()
+        ' The dialog belongs to frmMain and InsertImage puts the image filter on it, so the filter
+        ' is set again on every call.
+        Dim Dialog As OpenFileDialog = frmMain.OpenFileDialog
+        Dialog.RestoreDirectory = True
+        Dialog.Filter = ModuleMain.FileDialogFilter
+
+        If Dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            ' EndsWith here is case-sensitive, so a file named "A.RTF" is loaded as plain text.
+            If Dialog.FileName.EndsWith(".rtf") Then
+                NewDoc()
+                NewForm.rtxMain.LoadFile(Dialog.FileName, RichTextBoxStreamType.RichText)
+                NewForm.Text = Dialog.FileName
+                ' Read-only documents are greyed so the state is visible in the window.
+                If Dialog.ReadOnlyChecked Then
+                    NewForm.rtxMain.ReadOnly = True
+                    NewForm.rtxMain.BackColor = System.Drawing.Color.LightGray
+                End If
+                frmMain.LabelStatus.Text = "正在打开文件 " + frmMain.OpenFileDialog.FileName
+                frmMain.LabelStatus.Text = "已打开文件 " + frmMain.OpenFileDialog.FileName
+                frmMain.tmrChangeStatusText.Enabled = True
+
+            Else
+                NewDoc()
+                NewForm.rtxMain.LoadFile(Dialog.FileName, RichTextBoxStreamType.PlainText)
+                NewForm.Text = Dialog.FileName
+                If Dialog.ReadOnlyChecked = True Then
+                    NewForm.rtxMain.ReadOnly = True
+                    NewForm.rtxMain.BackColor = System.Drawing.Color.LightGray
+                End If
+
+                frmMain.LabelStatus.Text = "正在打开文件 " + frmMain.OpenFileDialog.FileName
+                frmMain.LabelStatus.Text = "已打开文件 " + frmMain.OpenFileDialog.FileName
+                frmMain.tmrChangeStatusText.Enabled = True
+
+                ' Only plain-text opens switch the format, zoom and insert ribbon bars off;
+                ' rich-text opens leave them as they were.
+                FormatEnabled(False)
+            End If
+            frmDoc.CurrentFileChangedOrSaved(frmDoc.FileState.FileSaved)
+            ' Clearing the name keeps the next use of this shared dialog from starting on this
+            ' file.
+            Dialog.FileName = ""
+        End If
+
+
+        ' This only drops the local reference; the dialog on frmMain stays.
+        Dialog = Nothing
+
+    End Sub
+
+    Public Sub OpenFile(ByVal Path As String)
+        If Path.EndsWith(".rtf") Then
+            NewDoc()
+            NewForm.rtxMain.LoadFile(Path, RichTextBoxStreamType.RichText)
+            NewForm.Text = Path
+
+            ' Without a dialog, read-only comes from the file's own attribute.
+            If My.Computer.FileSystem.GetFileInfo(Path).IsReadOnly Then
+                NewForm.rtxMain.ReadOnly = True
+                NewForm.rtxMain.BackColor = System.Drawing.Color.LightGray
+            End If
+            frmMain.LabelStatus.Text = "正在打开文件 " + Path
+            frmMain.LabelStatus.Text = "已打开文件 " + Path
+            frmMain.tmrChangeStatusText.Enabled = True
+
+        Else
+            NewDoc()
+            NewForm.rtxMain.LoadFile(Path, RichTextBoxStreamType.PlainText)
+            NewForm.Text = Path
+
+            If My.Computer.FileSystem.GetFileInfo(Path).IsReadOnly Then
+                NewForm.rtxMain.ReadOnly = True
+                NewForm.rtxMain.BackColor = System.Drawing.Color.LightGray
+            End If
+            frmMain.LabelStatus.Text = "正在打开文件 " + Path
+            frmMain.LabelStatus.Text = "已打开文件 " + Path
+            frmMain.tmrChangeStatusText.Enabled = True
+
+
+            FormatEnabled(False)
+        End If
+        frmDoc.CurrentFileChangedOrSaved(frmDoc.FileState.FileSaved)
+
+    End Sub
+
+    '保存文件
+    Public Sub SaveFile()
+        ' Controls("rtxmain") looks the name up ignoring case, so it finds rtxMain. Every command
+        ' here expects an active MDI child; with none, ActiveMdiChild is Nothing and the lookup
+        ' throws.
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+
+        Dim Dialog As SaveFileDialog = frmMain.SaveFileDialog
+        Dialog.RestoreDirectory = True
+        Dialog.Filter = ModuleMain.FileDialogFilter
+
+        ' The whole condition reduces to the title starting with 未命名文件, so a named file marked "
+        ' *" is written in place without a dialog.
+        If (ActiveMdiChildForm.Text.StartsWith("未命名文件") Or ActiveMdiChildForm.Text.EndsWith(" *")) And ActiveMdiChildForm.Text.StartsWith("未命名文件") Then
+            If Dialog.ShowDialog = Windows.Forms.DialogResult.OK And Dialog.FileName.Length > 0 Then
+                ' The title still holds the old name at this point, so the format follows it
+                ' rather than the name chosen in the dialog.
+                If GetActiveFileExtension.EndsWith(".rtf") Then
+                    ActiveRichTextBox.SaveFile(Dialog.FileName, RichTextBoxStreamType.RichText)
+                Else
+                    ActiveRichTextBox.SaveFile(Dialog.FileName, RichTextBoxStreamType.PlainText)
+                End If
+                ActiveMdiChildForm.Text = Dialog.FileName
+                frmMain.LabelStatus.Text = "正在保存文件 " + frmMain.OpenFileDialog.FileName
+                frmMain.LabelStatus.Text = "已保存文件 " + frmMain.OpenFileDialog.FileName
+                frmMain.tmrChangeStatusText.Enabled = True
+
+            End If
+        Else
+            If GetActiveFileExtension.EndsWith(".rtf") Then
+                ActiveRichTextBox.SaveFile(ModuleMain.GetActiveFilePath, RichTextBoxStreamType.RichText)
+                ' Resetting the title to the stripped path removes the " *" marker.
+                ActiveMdiChildForm.Text = ModuleMain.GetActiveFilePath()
+
+            Else
+                ActiveRichTextBox.SaveFile(ModuleMain.GetActiveFilePath, RichTextBoxStreamType.PlainText)
+                ActiveMdiChildForm.Text = ModuleMain.GetActiveFilePath()
+
+            End If
+        End If
+        frmDoc.CurrentFileChangedOrSaved(frmDoc.FileState.FileSaved)
+        Dialog.FileName = ""
+
+        Dialog = Nothing
+    End Sub
+
+    '另存为
+    Public Sub SaveAsFile()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+
+        Dim Dialog As SaveFileDialog = frmMain.SaveFileDialog
+        Dialog.RestoreDirectory = True
+        Dialog.Filter = ModuleMain.FileDialogFilter
+
+        ' As in SaveFile, the format follows the current title, not the name chosen in the dialog.
+        If Dialog.ShowDialog = Windows.Forms.DialogResult.OK And Dialog.FileName.Length > 0 Then
+            If GetActiveFileExtension.EndsWith(".rtf") Then
+                ActiveRichTextBox.SaveFile(Dialog.FileName, RichTextBoxStreamType.RichText)
+                ActiveMdiChildForm.Text = Dialog.FileName
+            Else
+                ActiveRichTextBox.SaveFile(Dialog.FileName, RichTextBoxStreamType.PlainText)
+                ActiveMdiChildForm.Text = Dialog.FileName
+            End If
+            Dialog.FileName = ""
+        End If
+
+        Dialog = Nothing
+    End Sub
+
+    ' 保存所有打开的文件
+    Public Sub SaveAllFile()
+
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+
+        For i = 0 To frmMain.MdiChildren.Length - 1
+
+            Dim Dialog As SaveFileDialog = frmMain.SaveFileDialog
+            Dialog.RestoreDirectory = True
+            Dialog.Filter = ModuleMain.FileDialogFilter
+
+            ' Unlike SaveFile, a named file marked " *" also gets a dialog here.
+            If ActiveMdiChildForm.Text.StartsWith("未命名文件") Or ActiveMdiChildForm.Text.EndsWith(" *") Then
+                If Dialog.ShowDialog = Windows.Forms.DialogResult.OK And Dialog.FileName.Length > 0 Then
+
+                    ' Files saved through the dialog here are always written as rich text,
+                    ' whatever name is chosen.
+                    ActiveRichTextBox.SaveFile(Dialog.FileName, RichTextBoxStreamType.RichText)
+
+                    frmMain.LabelStatus.Text = "正在保存文件 " + frmMain.OpenFileDialog.FileName
+                    frmMain.LabelStatus.Text = "已保存文件 " + frmMain.OpenFileDialog.FileName
+                    frmMain.tmrChangeStatusText.Enabled = True
+
+                    ActiveMdiChildForm.Text = Dialog.FileName
+
+                Else : Exit For
+                End If
+            Else
+                If GetActiveFileExtension.EndsWith(".rtf") Then
+                    ActiveRichTextBox.SaveFile(ModuleMain.GetActiveFilePath, RichTextBoxStreamType.RichText)
+                    ActiveMdiChildForm.Text = ModuleMain.GetActiveFilePath()
+
+                Else
+                    ActiveRichTextBox.SaveFile(ModuleMain.GetActiveFilePath, RichTextBoxStreamType.PlainText)
+                    ActiveMdiChildForm.Text = ModuleMain.GetActiveFilePath()
+
+                End If
+            End If
+
+            frmDoc.CurrentFileChangedOrSaved(frmDoc.FileState.FileSaved)
+            Dialog.FileName = ""
+
+            Dialog = Nothing
+        Next
+
+    End Sub
+
+    '全选
+    Public Sub SelectAll()
+
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveRichTextBox.SelectionStart = 0
+        ActiveRichTextBox.SelectionLength = ActiveRichTextBox.TextLength
+    End Sub
+
+
+    Public Sub Cut()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveRichTextBox.Cut()
+    End Sub
+    Public Sub CutAllText()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveRichTextBox.SelectAll()
+        ActiveRichTextBox.Cut()
+
+    End Sub
+
+    Public Sub Copy()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveRichTextBox.Copy()
+    End Sub
+    Public Sub CopyAllText()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ' The caller's selection is kept and put back, so copying everything leaves the caret and
+        ' selection where they were.
+        Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+        Dim defaultSelectionDength As Integer = ActiveRichTextBox.SelectionLength
+        ActiveRichTextBox.SelectAll()
+        ActiveRichTextBox.Copy()
+        ActiveRichTextBox.SelectionStart = defaultSelectionStart
+        ActiveRichTextBox.SelectionLength = defaultSelectionDength
+    End Sub
+    Public Sub Paste()
+
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+
+        If Not ActiveRichTextBox.SelectedText = "" Then
+            ActiveRichTextBox.SelectionStart = (ActiveRichTextBox.SelectionStart + ActiveRichTextBox.SelectionLength = 0)
+        End If
+        ActiveRichTextBox.Paste()
+    End Sub
+    Public Sub Undo()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveRichTextBox.Undo()
+    End Sub
+    Public Sub Redo()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveRichTextBox.Redo()
+    End Sub
+
+    Public Sub Bold()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+
+        ActiveMdiChildForm.SuspendLayout()
+        Try
+            ' VB's And evaluates both sides, so when SelectionFont is Nothing (a selection mixing
+            ' fonts) the size test throws a NullReferenceException and the work moves to the Catch
+            ' below. A selection whose single font has size 13 skips this line and takes the
+            ' per-character loop instead.
+            If Not ActiveRichTextBox.SelectionFont Is Nothing And Not ActiveRichTextBox.SelectionFont.Size = 13 Then
+                ' The flag is OR-ed into the existing style, so this only ever adds bold; nothing
+                ' in this routine clears it.
+                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Bold)
+            Else
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim i As Integer = defaultSelectionStart
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    i += 1
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Bold)
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+            End If
+        Catch ex As Exception
+            ' The exception is matched by its message text only, so this branch runs only when the
+            ' runtime reports it in exactly this wording; any other exception is dropped and the
+            ' text stays as it was.
+            If ex.Message = "未将对象引用设置到对象的实例。" Then
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim oldFont As Font = Nothing
+                Dim i As Integer = defaultSelectionStart
+                ' Each character is selected alone so that SelectionFont is never Nothing and each
+                ' keeps its own name and size. Example: start 4, length 3 formats positions 4, 5
+                ' and 6, then restores start 4 and length 3. A zero-length selection runs no
+                ' passes.
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    i += 1
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Bold)
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+            End If
+        End Try
+        ' The Catch never rethrows, so this resume is reached unless the handler's own loop
+        ' throws.
+        ActiveMdiChildForm.ResumeLayout()
+    End Sub
+
+
+    Public Sub Italic()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+
+        ActiveMdiChildForm.SuspendLayout()
+        Try
+            If Not ActiveRichTextBox.SelectionFont Is Nothing And Not ActiveRichTextBox.SelectionFont.Size = 13 Then
+                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Italic)
+            Else
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim i As Integer = defaultSelectionStart
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    i += 1
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Italic)
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+
+            End If
+        Catch ex As Exception
+            If ex.Message = "未将对象引用设置到对象的实例。" Then
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim oldFont As Font = Nothing
+                Dim i As Integer = defaultSelectionStart
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    i += 1
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Italic)
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+            End If
+
+        End Try
+        ActiveMdiChildForm.ResumeLayout()
+    End Sub
+    Public Sub UnderLine()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+
+        ActiveMdiChildForm.SuspendLayout()
+        Try
+            If Not ActiveRichTextBox.SelectionFont Is Nothing And Not ActiveRichTextBox.SelectionFont.Size = 13 Then
+                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Underline)
+            Else
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim i As Integer = defaultSelectionStart
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    i += 1
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Underline)
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+
+            End If
+        Catch ex As Exception
+            If ex.Message = "未将对象引用设置到对象的实例。" Then
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim oldFont As Font = Nothing
+                Dim i As Integer = defaultSelectionStart
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    i += 1
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Underline)
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+
+            End If
+        End Try
+        ActiveMdiChildForm.ResumeLayout()
+    End Sub
+    Public Sub StrikoutLine()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+
+        ActiveMdiChildForm.SuspendLayout()
+        Try
+            If Not ActiveRichTextBox.SelectionFont Is Nothing And Not ActiveRichTextBox.SelectionFont.Size = 13 Then
+                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Strikeout)
+            Else
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim i As Integer = defaultSelectionStart
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    i += 1
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Strikeout)
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+            End If
+        Catch ex As Exception
+            If ex.Message = "未将对象引用设置到对象的实例。" Then
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim oldFont As Font = Nothing
+                Dim i As Integer = defaultSelectionStart
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    i += 1
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style Or FontStyle.Strikeout)
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+
+            End If
+        End Try
+        ActiveMdiChildForm.ResumeLayout()
+    End Sub
+
+    '设置富文本文件字体大小
+    Public Sub ChangeFontSize()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+
+        ActiveMdiChildForm.SuspendLayout()
+
+        ' Read outside the Try, so with no item selected or a non-numeric item the exception
+        ' reaches the caller.
+        Dim defaultFontSize As Single = CSng((frmMain.ComboFontSize.SelectedItem).ToString())
+        Try
+            ' Same split as in Bold: a single-font selection gets one new Font at the chosen size,
+            ' and a mixed one throws here and is handled per character below.
+            If Not ActiveRichTextBox.SelectionFont Is Nothing And Not ActiveRichTextBox.SelectionFont.Size = 13 Then
+                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, defaultFontSize, ActiveRichTextBox.SelectionFont.Style)
+            Else
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim i As Integer = defaultSelectionStart
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    i += 1
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, defaultFontSize, ActiveRichTextBox.SelectionFont.Style)
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+            End If
+        Catch ex As Exception
+            If ex.Message = "未将对象引用设置到对象的实例。" Then
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim oldFont As Font = Nothing
+                Dim i As Integer = defaultSelectionStart
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    i += 1
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, defaultFontSize, ActiveRichTextBox.SelectionFont.Style)
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+
+            End If
+        End Try
+        ActiveMdiChildForm.ResumeLayout()
+    End Sub
+    '设置富文本文件字体
+    Public Sub ChangeFontStyle()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+
+        ActiveMdiChildForm.SuspendLayout()
+        ' Also outside the Try; a name that is not an installed font family makes the FontFamily
+        ' constructor throw.
+        Dim defaultFontStyle As FontFamily = New FontFamily(Convert.ToString((frmMain.ComboFontStyle.SelectedItem).ToString()))
+
+        Try
+            If Not ActiveRichTextBox.SelectionFont Is Nothing And Not ActiveRichTextBox.SelectionFont.Size = 13 Then
+                ActiveRichTextBox.SelectionFont = New Font(defaultFontStyle, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
+            Else
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim i As Integer = defaultSelectionStart
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    ActiveRichTextBox.SelectionFont = New Font(defaultFontStyle, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
+                    i += 1
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+            End If
+        Catch ex As Exception
+            If ex.Message = "未将对象引用设置到对象的实例。" Then
+                Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
+                Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
+                Dim oldFont As Font = Nothing
+                Dim i As Integer = defaultSelectionStart
+                Do While i <> defaultSelectionStart + defaultSelectionLength
+                    ActiveRichTextBox.SelectionStart = i
+                    ActiveRichTextBox.SelectionLength = 1
+                    ActiveRichTextBox.SelectionFont = New Font(defaultFontStyle, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
+                    i += 1
+                Loop
+                ActiveRichTextBox.SelectionStart = defaultSelectionStart
+                ActiveRichTextBox.SelectionLength = defaultSelectionLength
+
+            End If
+        End Try
+        ActiveMdiChildForm.ResumeLayout()
+    End Sub
+
+    '列表符号
+    Public Sub Bullets()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        '设置列表
+        ActiveRichTextBox.SelectionBullet = Not ActiveRichTextBox.SelectionBullet
+
+    End Sub
+
+    '上标
+    Public Sub SuperScript(ByVal Enabled As Boolean)
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+
+        If Enabled = True Then
+            ' CInt throws on text that is not a whole number. Superscript and subscript share
+            ' SelectionCharOffset, so setting one replaces the other and turning either off
+            ' returns the text to the baseline.
+            ActiveRichTextBox.SelectionCharOffset = CInt(frmMain.TextBoxSuperScript.Text)
+        Else
+            '取消上标
+            ActiveRichTextBox.SelectionCharOffset = 0
+        End If
+    End Sub
+    '下标
+    Public Sub SubScript(ByVal Enabled As Boolean)
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+
+        If Enabled = True Then
+            ' The value is used as typed; positive offsets raise text and only a negative one
+            ' lowers it.
+            ActiveRichTextBox.SelectionCharOffset = CInt(frmMain.TextBoxSubScript.Text)
+
+        Else
+            '取消下标
+            ActiveRichTextBox.SelectionCharOffset = 0
+
+        End If
+    End Sub
+
+    ' 左对齐
+    Public Sub LeftAlignText()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        '文本左对齐
+        ActiveRichTextBox.SelectionAlignment = HorizontalAlignment.Left
+    End Sub
+    '居中对齐
+    Public Sub CenterAlignText()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        '文本居中对齐
+        ActiveRichTextBox.SelectionAlignment = HorizontalAlignment.Center
+    End Sub
+    '右对齐
+    Public Sub RightAlignText()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        '文本右对齐
+        ActiveRichTextBox.SelectionAlignment = HorizontalAlignment.Right
+    End Sub
+
+    ' 页面设置
+    Public Sub PageSetting()
+
+    End Sub
+
+    ' 打印
+    Public Sub PrintFile()
+
+    End Sub
+
+    ' 打印预览
+    Public Sub PrintPreview()
+
+    End Sub
+
+    ' 插入图片
+    Public Sub InsertImage()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        Dim Image As Bitmap = Nothing
+
+        Dim Dialog As OpenFileDialog = frmMain.OpenFileDialog
+
+        Dialog.Filter = ImageDialogFilter
+        Dialog.RestoreDirectory = True
+
+        If Dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            ' FromFile keeps the picture file open for as long as the Image lives. If the dialog
+            ' is cancelled, Image stays Nothing and the clipboard steps below still run.
+            Image = DirectCast(Drawing.Image.FromFile(Dialog.FileName), Bitmap)
+        End If
+
+        ' 通过剪贴板粘贴图片
+        Dim Data As New DataObject
+        ' The user's clipboard is saved here and put back after the paste, so inserting a picture
+        ' leaves it as it was.
+        Dim oldData As DataObject = DirectCast(Clipboard.GetDataObject(), DataObject)
+
+        Data.SetData(System.Windows.Forms.DataFormats.Bitmap, True, Image)
+        ' True keeps the data on the clipboard after the program exits.
+        Clipboard.SetDataObject(Data, True)
+        Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+        ' Paste runs only if the box accepts bitmaps; otherwise nothing is inserted.
+        If ActiveRichTextBox.CanPaste(Format) Then ActiveRichTextBox.Paste(Format)
+        Clipboard.SetDataObject(oldData, True)
+
+        Dialog = Nothing
+    End Sub
+
+    ' 删除文件
+    Public Sub DeleteFileFormDisk()
+        ' 读取注册表确定删除方式
+        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        Dim Path As String = GetActiveFilePath()
+        ' Untitled windows have no file on disk to delete.
+        If Not Path.StartsWith("未命名文件") Then
+            Try
+                ' GetValue gives Nothing when the key or value is missing, and that case goes to
+                ' the recycle bin. Any other stored text matches no branch, so nothing is deleted
+                ' and the window stays open.
+                Dim Value As Object = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "DelectFileTo", Nothing)
+                If Value = ModuleMain.DelectFileRecycleBin Then
+                    ' AllDialogs shows the system confirmation; cancelling it throws, which the
+                    ' empty Catch drops, so the window closes only after a deletion that went
+                    ' through.
+                    My.Computer.FileSystem.DeleteFile(Path, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                    ActiveMdiChildForm.Close()
+                ElseIf Value = ModuleMain.DelectFilePermanently Then
+                    My.Computer.FileSystem.DeleteFile(Path, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.DeletePermanently)
+                    ActiveMdiChildForm.Close()
+                ElseIf Value = Nothing Then
+                    My.Computer.FileSystem.DeleteFile(Path, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                    ActiveMdiChildForm.Close()
+                End If
+
+            Catch ex As Exception
+            End Try
+
+        Else
+            MessageBox.Show("必须先保存才能删除文件。", "错误", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+        End If
+
+
+    End Sub
+
+    ' 字体对话框
+    Public Sub ShowFontDialog()
+        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+        frmMain.FontDialog.Font = ActiveRichTextBox.SelectionFont
+        If frmMain.FontDialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+            ActiveRichTextBox.SelectionFont = frmMain.FontDialog.Font
+            ' Brings the ribbon buttons and combos in line with the font just applied.
+            frmMain.ButtonBold.Checked = frmMain.FontDialog.Font.Bold
+
+            frmMain.ButtonItalic.Checked = frmMain.FontDialog.Font.Italic
+            frmMain.ButtonUnderLine.Checked = frmMain.FontDialog.Font.Underline
+            frmMain.ButtonStrikoutLine.Checked = frmMain.FontDialog.Font.Strikeout
+            frmMain.ComboFontStyle.Text = frmMain.FontDialog.Font.Name
+            frmMain.ComboFontSize.Text = CStr(frmMain.FontDialog.Font.Size)
+
+        End If
+    End Sub
+
+    Public Sub FormatEnabled(ByVal Enabled As Boolean)
+        frmMain.RibbonBarFormat.Enabled = Enabled
+
+        frmMain.RibbonBarZoom.Enabled = Enabled
+        frmMain.RibbonBarInsert.Enabled = Enabled
+
+    End Sub
+
+    ''' <summary>
+    ''' Sets the same three ribbon bars as FormatEnabled plus the file, print, undo, zoom and
+    ''' clipboard controls.
+    ''' </summary>
+    Public Sub ToolBarButtonAndMenuItemEnabled(ByVal Enabled As Boolean)
+        frmOptions.chkWordWrap.Enabled = Enabled
+        frmMain.TopButtonSave.Enabled = Enabled
+        frmMain.TopButtonPrint.Enabled = Enabled
+        frmMain.TopButtonUndo.Enabled = Enabled
+        frmMain.TopButtonRedo.Enabled = Enabled
+        frmMain.StartButtonItemSave.Enabled = Enabled
+        frmMain.StartButtonItemSaveAs.Enabled = Enabled
+        frmMain.StartButtonItemSaveAll.Enabled = Enabled
+        frmMain.StartButtonItemPrint.Enabled = Enabled
+        frmMain.StartButtonItemPrintPreview.Enabled = Enabled
+        frmMain.StartButtonItemDeleteFileFormDisk.Enabled = Enabled
+        frmMain.SliderZoom.Enabled = Enabled
+        frmMain.RibbonBarClipardBord.Enabled = Enabled
+
+        frmMain.RibbonBarFormat.Enabled = Enabled
+        frmMain.RibbonBarZoom.Enabled = Enabled
+        frmMain.RibbonBarInsert.Enabled = Enabled
+
+    End Sub
+
+End Module
