@@ -194,8 +194,8 @@ Module ModuleMain
                         ActiveRichTextBox.SaveFile(.FileName, RichTextBoxStreamType.PlainText)
                     End If
                     ActiveMdiChildForm.Text = .FileName
-                    frmMain.tslblStatus.Text = "正在保存文件 " & frmMain.OpenFileDialog.FileName
-                    frmMain.tslblStatus.Text = "已保存文件 " & frmMain.OpenFileDialog.FileName
+                    frmMain.tslblStatus.Text = "正在保存文件 " & .FileName
+                    frmMain.tslblStatus.Text = "已保存文件 " & .FileName
                     frmMain.tmrChangeStatusText.Enabled = True
                 End If
             Else
@@ -243,17 +243,20 @@ Module ModuleMain
 
     Public Sub SaveAllFile()
         'Description:保存所有窗口文档。
-        ActiveRichTextBox = frmMain.ActiveMdiChild.Controls("rtxmain")
-        ActiveMdiChildForm = frmMain.ActiveMdiChild
-        For i As Integer = 0 To frmMain.MdiChildren.Length - 1
+        For Each doc As Form In frmMain.MdiChildren
+            ' Each document is activated in turn, so the routines that read the active window
+            ' work on it.
+            doc.Activate()
+            ActiveRichTextBox = frmMain.ActiveMdiChild.Controls("rtxmain")
+            ActiveMdiChildForm = frmMain.ActiveMdiChild
             With frmMain.SaveFileDialog
                 .RestoreDirectory = True
                 .Filter = FileDialogFilter
-                If ActiveMdiChildForm.Text.StartsWith("未命名文件") Or ActiveMdiChildForm.Text.EndsWith(" *") Then
+                If ActiveMdiChildForm.Text.StartsWith("未命名文件") Then
                     If .ShowDialog = Windows.Forms.DialogResult.OK And .FileName.Length > 0 Then
                         ActiveRichTextBox.SaveFile(.FileName, RichTextBoxStreamType.RichText)
-                        frmMain.tslblStatus.Text = "正在保存文件 " & frmMain.OpenFileDialog.FileName
-                        frmMain.tslblStatus.Text = "已保存文件 " & frmMain.OpenFileDialog.FileName
+                        frmMain.tslblStatus.Text = "正在保存文件 " & .FileName
+                        frmMain.tslblStatus.Text = "已保存文件 " & .FileName
                         frmMain.tmrChangeStatusText.Enabled = True
                         ActiveMdiChildForm.Text = .FileName
                     Else
@@ -263,11 +266,9 @@ Module ModuleMain
                     End If
                 Else
                     If GetActiveFileExtension.EndsWith(".rtf") Then
-                        ActiveRichTextBox.SaveFile(.FileName, RichTextBoxStreamType.RichText)
-                        ActiveMdiChildForm.Text = .FileName
+                        ActiveRichTextBox.SaveFile(GetActiveFilePath, RichTextBoxStreamType.RichText)
                     Else
-                        ActiveRichTextBox.SaveFile(.FileName, RichTextBoxStreamType.RichText)
-                        ActiveMdiChildForm.Text = .FileName
+                        ActiveRichTextBox.SaveFile(GetActiveFilePath, RichTextBoxStreamType.PlainText)
                     End If
                 End If
                 frmDoc.CurrentFileChangedOrSaved(frmDoc.FileState.FileSaved)
@@ -329,16 +330,21 @@ Module ModuleMain
     Public Sub Paste()
         'Description:粘贴复制好的内容。
         ActiveRichTextBox = frmMain.ActiveMdiChild.Controls("rtxmain")
-        If ActiveRichTextBox.SelectedText <> "" Then
-            ' VB turns True into -1, so the negation gives 1 when SelectionStart + SelectionLength
-            ' is 0 and 0 otherwise. Non-empty selected text means a length of at least 1, so the
-            ' sum is never 0 here and this line always sets the start to 0.
-            ActiveRichTextBox.SelectionStart = -(((ActiveRichTextBox.SelectionStart + ActiveRichTextBox.SelectionLength) = 0))
-        End If
-
+        ' Paste replaces the selected text, if any.
         ActiveRichTextBox.Paste()
     End Sub
     'Description:粘贴复制好的内容。
+
+    Public Sub Find()
+        'Description:查找文本。
+        ActiveRichTextBox = frmMain.ActiveMdiChild.Controls("rtxmain")
+        Dim text As String = InputBox("查找内容:", "查找")
+        If text = "" Then Exit Sub
+        If ActiveRichTextBox.Find(text, ActiveRichTextBox.SelectionStart + ActiveRichTextBox.SelectionLength, RichTextBoxFinds.None) = -1 Then
+            MessageBox.Show("找不到 """ & text & """。", "查找", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+    End Sub
+    'Description:查找文本。
 
     Public Sub Undo()
         'Description:撤销上一步操作。
@@ -370,10 +376,9 @@ Module ModuleMain
             ' and raises NullReferenceException, which the Catch below handles. SelectionFont is
             ' Nothing when the selection mixes fonts. Those selections, and a font of exactly size
             ' 13, are restyled one character at a time so each character keeps its own name and
-            ' size. Adding 1 puts the value of FontStyle.Bold into the integer style before it is
-            ' cast back.
+            ' size. Xor turns bold on where it is off and off where it is on.
             If ActiveRichTextBox.SelectionFont IsNot Nothing And ActiveRichTextBox.SelectionFont.Size <> 13 Then
-                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 1, FontStyle))
+                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Bold, FontStyle))
             Else
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
@@ -385,7 +390,7 @@ Module ModuleMain
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
                     i += 1
-                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 1, FontStyle))
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Bold, FontStyle))
                 Loop
                 ActiveRichTextBox.SelectionStart = start
                 ActiveRichTextBox.SelectionLength = length
@@ -403,7 +408,7 @@ Module ModuleMain
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
                     i += 1
-                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 1, FontStyle))
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Bold, FontStyle))
                 Loop
                 ActiveRichTextBox.SelectionStart = start
                 ActiveRichTextBox.SelectionLength = length
@@ -419,9 +424,9 @@ Module ModuleMain
         ActiveMdiChildForm = frmMain.ActiveMdiChild
         ActiveMdiChildForm.SuspendLayout()
         Try
-            ' Same scheme as Bold; 2 is the value of FontStyle.Italic.
+            ' Same scheme as Bold, toggling FontStyle.Italic.
             If ActiveRichTextBox.SelectionFont IsNot Nothing And ActiveRichTextBox.SelectionFont.Size <> 13 Then
-                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 2, FontStyle))
+                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Italic, FontStyle))
             Else
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
@@ -430,7 +435,7 @@ Module ModuleMain
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
                     i += 1
-                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 2, FontStyle))
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Italic, FontStyle))
                 Loop
                 ActiveRichTextBox.SelectionStart = start
                 ActiveRichTextBox.SelectionLength = length
@@ -445,7 +450,7 @@ Module ModuleMain
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
                     i += 1
-                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 2, FontStyle))
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Italic, FontStyle))
                 Loop
                 ActiveRichTextBox.SelectionStart = start
                 ActiveRichTextBox.SelectionLength = length
@@ -461,9 +466,9 @@ Module ModuleMain
         ActiveMdiChildForm = frmMain.ActiveMdiChild
         ActiveMdiChildForm.SuspendLayout()
         Try
-            ' Same scheme as Bold; 4 is the value of FontStyle.Underline.
+            ' Same scheme as Bold, toggling FontStyle.Underline.
             If ActiveRichTextBox.SelectionFont IsNot Nothing And ActiveRichTextBox.SelectionFont.Size <> 13 Then
-                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 4, FontStyle))
+                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Underline, FontStyle))
             Else
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
@@ -472,7 +477,7 @@ Module ModuleMain
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
                     i += 1
-                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 4, FontStyle))
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Underline, FontStyle))
                 Loop
                 ActiveRichTextBox.SelectionStart = start
                 ActiveRichTextBox.SelectionLength = length
@@ -487,7 +492,7 @@ Module ModuleMain
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
                     i += 1
-                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 4, FontStyle))
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Underline, FontStyle))
                 Loop
                 ActiveRichTextBox.SelectionStart = start
                 ActiveRichTextBox.SelectionLength = length
@@ -503,9 +508,9 @@ Module ModuleMain
         ActiveMdiChildForm = frmMain.ActiveMdiChild
         ActiveMdiChildForm.SuspendLayout()
         Try
-            ' Same scheme as Bold; 8 is the value of FontStyle.Strikeout.
+            ' Same scheme as Bold, toggling FontStyle.Strikeout.
             If ActiveRichTextBox.SelectionFont IsNot Nothing And ActiveRichTextBox.SelectionFont.Size <> 13 Then
-                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 8, FontStyle))
+                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Strikeout, FontStyle))
             Else
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
@@ -514,7 +519,7 @@ Module ModuleMain
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
                     i += 1
-                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 8, FontStyle))
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Strikeout, FontStyle))
                 Loop
                 ActiveRichTextBox.SelectionStart = start
                 ActiveRichTextBox.SelectionLength = length
@@ -529,7 +534,7 @@ Module ModuleMain
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
                     i += 1
-                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style + 8, FontStyle))
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, ActiveRichTextBox.SelectionFont.Size, CType(ActiveRichTextBox.SelectionFont.Style Xor FontStyle.Strikeout, FontStyle))
                 Loop
                 ActiveRichTextBox.SelectionStart = start
                 ActiveRichTextBox.SelectionLength = length
@@ -764,13 +769,13 @@ Module ModuleMain
                         ' user cancels, DeleteFile throws OperationCanceledException, the empty
                         ' Catch absorbs it and the window stays open. The window closes only after
                         ' the delete returns.
-                        My.Computer.FileSystem.DeleteFile(FullPath, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                        FileIO.FileSystem.DeleteFile(FullPath, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
                         ActiveMdiChildForm.Close()
                     Case DelectFilePermanently
-                        My.Computer.FileSystem.DeleteFile(FullPath, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, FileIO.RecycleOption.DeletePermanently)
+                        FileIO.FileSystem.DeleteFile(FullPath, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, FileIO.RecycleOption.DeletePermanently)
                         ActiveMdiChildForm.Close()
                     Case Nothing
-                        My.Computer.FileSystem.DeleteFile(FullPath, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                        FileIO.FileSystem.DeleteFile(FullPath, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
                         ActiveMdiChildForm.Close()
                 End Select
             Catch ex As Exception

@@ -209,8 +209,8 @@ Module ModuleMain
                     ActiveRichTextBox.SaveFile(Dialog.FileName, RichTextBoxStreamType.PlainText)
                 End If
                 ActiveMdiChildForm.Text = Dialog.FileName
-                frmMain.LabelStatus.Text = "正在保存文件 " + frmMain.OpenFileDialog.FileName
-                frmMain.LabelStatus.Text = "已保存文件 " + frmMain.OpenFileDialog.FileName
+                frmMain.LabelStatus.Text = "正在保存文件 " + Dialog.FileName
+                frmMain.LabelStatus.Text = "已保存文件 " + Dialog.FileName
                 frmMain.tmrChangeStatusText.Enabled = True
 
             End If
@@ -259,25 +259,27 @@ Module ModuleMain
     ' 保存所有打开的文件
     Public Sub SaveAllFile()
 
-        ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
-
-        For i = 0 To frmMain.MdiChildren.Length - 1
+        For Each doc As Form In frmMain.MdiChildren
+            ' Each document is activated in turn, so the routines that read the active window
+            ' work on it.
+            doc.Activate()
+            ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
+            ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
 
             Dim Dialog As SaveFileDialog = frmMain.SaveFileDialog
             Dialog.RestoreDirectory = True
             Dialog.Filter = ModuleMain.FileDialogFilter
 
-            ' Unlike SaveFile, a named file marked " *" also gets a dialog here.
-            If ActiveMdiChildForm.Text.StartsWith("未命名文件") Or ActiveMdiChildForm.Text.EndsWith(" *") Then
+            ' As in SaveFile, only untitled documents get a dialog.
+            If ActiveMdiChildForm.Text.StartsWith("未命名文件") Then
                 If Dialog.ShowDialog = Windows.Forms.DialogResult.OK And Dialog.FileName.Length > 0 Then
 
                     ' Files saved through the dialog here are always written as rich text,
                     ' whatever name is chosen.
                     ActiveRichTextBox.SaveFile(Dialog.FileName, RichTextBoxStreamType.RichText)
 
-                    frmMain.LabelStatus.Text = "正在保存文件 " + frmMain.OpenFileDialog.FileName
-                    frmMain.LabelStatus.Text = "已保存文件 " + frmMain.OpenFileDialog.FileName
+                    frmMain.LabelStatus.Text = "正在保存文件 " + Dialog.FileName
+                    frmMain.LabelStatus.Text = "已保存文件 " + Dialog.FileName
                     frmMain.tmrChangeStatusText.Enabled = True
 
                     ActiveMdiChildForm.Text = Dialog.FileName
@@ -343,11 +345,19 @@ Module ModuleMain
 
         ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
 
-        If Not ActiveRichTextBox.SelectedText = "" Then
-            ActiveRichTextBox.SelectionStart = (ActiveRichTextBox.SelectionStart + ActiveRichTextBox.SelectionLength = 0)
-        End If
+        ' Paste replaces the selected text, if any.
         ActiveRichTextBox.Paste()
     End Sub
+    '查找
+    Public Sub Find()
+        ActiveRichTextBox = frmMain.ActiveMdiChild.Controls("rtxmain")
+        Dim text As String = InputBox("查找内容:", "查找")
+        If text = "" Then Exit Sub
+        If ActiveRichTextBox.Find(text, ActiveRichTextBox.SelectionStart + ActiveRichTextBox.SelectionLength, RichTextBoxFinds.None) = -1 Then
+            MessageBox.Show("找不到 """ & text & """。", "查找", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+    End Sub
+
     Public Sub Undo()
         ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
         ActiveRichTextBox.Undo()
@@ -750,13 +760,13 @@ Module ModuleMain
                     ' AllDialogs shows the system confirmation; cancelling it throws, which the
                     ' empty Catch drops, so the window closes only after a deletion that went
                     ' through.
-                    My.Computer.FileSystem.DeleteFile(Path, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                    FileIO.FileSystem.DeleteFile(Path, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
                     ActiveMdiChildForm.Close()
                 ElseIf Value = ModuleMain.DelectFilePermanently Then
-                    My.Computer.FileSystem.DeleteFile(Path, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.DeletePermanently)
+                    FileIO.FileSystem.DeleteFile(Path, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.DeletePermanently)
                     ActiveMdiChildForm.Close()
                 ElseIf Value = Nothing Then
-                    My.Computer.FileSystem.DeleteFile(Path, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                    FileIO.FileSystem.DeleteFile(Path, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
                     ActiveMdiChildForm.Close()
                 End If
 

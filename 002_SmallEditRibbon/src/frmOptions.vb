@@ -114,7 +114,7 @@ Public Class frmOptions
         ' False in the Boolean variables.
         If varTopMostForm = True Or varWordWrap = True Or varNewFileWhenStart = True Or varDelectFileTo <> Nothing Or varFileToopTips <> Nothing Or varFileIconStyle <> Nothing Or varFileVolumeLabel <> Nothing Or varFileOpenStyle <> Nothing Or varFileOpenStyleException <> Nothing Or varFileShowHiddenFile = True Or varFileShowSystemFile = True Then
             Dim varOpenStyleExceptionList As String()
-            varOpenStyleExceptionList = varFileOpenStyleException.Split("|")
+            varOpenStyleExceptionList = If(varFileOpenStyleException, "").Split("|")
             chkTopMostForm.Checked = varTopMostForm
             chkWordWrap.Checked = varWordWrap
             chkNewFileWhenStart.Checked = varNewFileWhenStart
