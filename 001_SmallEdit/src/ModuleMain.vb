@@ -340,8 +340,11 @@ Module ModuleMain
         ActiveRichTextBox = frmMain.ActiveMdiChild.Controls("rtxmain")
         Dim text As String = InputBox("查找内容:", "查找")
         If text = "" Then Exit Sub
-        If ActiveRichTextBox.Find(text, ActiveRichTextBox.SelectionStart + ActiveRichTextBox.SelectionLength, RichTextBoxFinds.None) = -1 Then
+        Dim found As Integer = ActiveRichTextBox.Find(text, ActiveRichTextBox.SelectionStart + ActiveRichTextBox.SelectionLength, RichTextBoxFinds.None)
+        If found = -1 Then
             MessageBox.Show("找不到 """ & text & """。", "查找", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            ActiveRichTextBox.Select(found, text.Length)
         End If
     End Sub
     'Description:查找文本。
@@ -699,24 +702,49 @@ Module ModuleMain
 #End Region
 
 #Region "文件菜单使用的函数。"
+    ''' <summary>
+    ''' 页面设置、打印和打印预览共用的打印文档；PrintPage 把当前文档的文本按页打印出来。
+    ''' </summary>
+    Private WithEvents PrintDocument As New PrintDocument
+    Private PrintText As String
+
     Public Sub PageSetting()
         'Description:实现页面设置功能。
-
+        Using dialog As New PageSetupDialog With {.Document = PrintDocument}
+            dialog.ShowDialog()
+        End Using
     End Sub
     'Description:实现页面设置功能。
 
     Public Sub PrintFile()
         'Description:打印文件。
-
+        Using dialog As New PrintDialog With {.Document = PrintDocument}
+            If dialog.ShowDialog = DialogResult.OK Then PrintDocument.Print()
+        End Using
     End Sub
     'Description:打印文件功能。
 
 
     Public Sub PrintPreview()
         'Description:打印预览。
-
+        Using dialog As New PrintPreviewDialog With {.Document = PrintDocument}
+            dialog.ShowDialog()
+        End Using
     End Sub
     'Description:打印预览。
+
+    Private Sub PrintDocument_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrintDocument.BeginPrint
+        PrintText = frmMain.ActiveMdiChild.Controls("rtxmain").Text
+    End Sub
+
+    Private Sub PrintDocument_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument.PrintPage
+        Dim font As Font = frmMain.ActiveMdiChild.Controls("rtxmain").Font
+        Dim chars, lines As Integer
+        e.Graphics.MeasureString(PrintText, font, e.MarginBounds.Size, StringFormat.GenericTypographic, chars, lines)
+        e.Graphics.DrawString(PrintText.Substring(0, chars), font, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+        PrintText = PrintText.Substring(chars)
+        e.HasMorePages = PrintText.Length > 0
+    End Sub
 
     ''' <summary>
     ''' 插入图片

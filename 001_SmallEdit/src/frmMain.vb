@@ -83,6 +83,7 @@ Partial Public Class frmMain
         For Each family As FontFamily In FontFamily.Families
             tscmbFontStyle.Items.Add(family.Name)
         Next
+        LoadFileView()
         tslblUserName.Text = My.Computer.Name & "\" & Environment.UserName
         Me.TopMost = If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", Nothing), False)
         If If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", Nothing), False) Then NewDoc()

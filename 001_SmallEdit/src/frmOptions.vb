@@ -51,12 +51,13 @@ Public Class frmOptions
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyle", "ExternalExceptionUseExternal", Microsoft.Win32.RegistryValueKind.String)
         End If
 
-        ' Booleans are saved as the strings "True"/"False"; Load converts them back.
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileVolumeLabel", chkFileVolumeLabel.Checked, Microsoft.Win32.RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileToopTips", chkFileToopTips.Checked, Microsoft.Win32.RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", chkNewFileWhenStart.Checked, Microsoft.Win32.RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", chkTopMostForm.Checked, Microsoft.Win32.RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "WordWrap", chkWordWrap.Checked, Microsoft.Win32.RegistryValueKind.String)
+        ' Booleans are saved as the strings "True"/"False" (ToString: Mono's registry takes only
+        ' a string for a String value); Load converts them back.
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileVolumeLabel", chkFileVolumeLabel.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileToopTips", chkFileToopTips.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", chkNewFileWhenStart.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", chkTopMostForm.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "WordWrap", chkWordWrap.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
         Me.Close()
     End Sub
 

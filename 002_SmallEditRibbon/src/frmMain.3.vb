@@ -121,6 +121,7 @@ Partial Public Class frmMain
         For Each family As FontFamily In FontFamily.Families
             ComboFontStyle.Items.Add(family.Name)
         Next
+        LoadFileView()
         Me.TopMost = If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", Nothing), False)
         If If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", Nothing), False) Then NewDoc()
         ToolBarButtonAndMenuItemEnabled(Me.ActiveMdiChild IsNot Nothing)

@@ -61,13 +61,13 @@ Public Class frmOptions
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyle", "ExternalExceptionUseExternal", RegistryValueKind.String)
         End If
 
-        ' These Booleans are stored as the strings "True" and "False"; Load converts them back
-        ' when assigning to Checked.
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileVolumeLabel", chkFileVolumeLabel.Checked, RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileToopTips", chkFileToopTips.Checked, RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", chkNewFileWhenStart.Checked, RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", chkTopMostForm.Checked, RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "WordWrap", chkWordWrap.Checked, RegistryValueKind.String)
+        ' These Booleans are stored as the strings "True" and "False" (ToString: Mono's registry
+        ' takes only a string for a String value); Load converts them back when assigning to Checked.
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileVolumeLabel", chkFileVolumeLabel.Checked.ToString, RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileToopTips", chkFileToopTips.Checked.ToString, RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", chkNewFileWhenStart.Checked.ToString, RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", chkTopMostForm.Checked.ToString, RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "WordWrap", chkWordWrap.Checked.ToString, RegistryValueKind.String)
 
         Me.Close()
     End Sub
