@@ -187,8 +187,8 @@ Module ModuleMain
             ' path in its title.
             If (ActiveMdiChildForm.Text.StartsWith("未命名文件") Or ActiveMdiChildForm.Text.EndsWith(" *")) And ActiveMdiChildForm.Text.StartsWith("未命名文件") Then
                 If .ShowDialog = Windows.Forms.DialogResult.OK And .FileName.Length > 0 Then
-                    ' The stream type follows the window title, not the name chosen in the dialog.
-                    If GetActiveFileExtension.EndsWith(".rtf") Then
+                    ' The stream type follows the name chosen in the dialog.
+                    If .FileName.ToLower.EndsWith(".rtf") Then
                         ActiveRichTextBox.SaveFile(.FileName, RichTextBoxStreamType.RichText)
                     Else
                         ActiveRichTextBox.SaveFile(.FileName, RichTextBoxStreamType.PlainText)
@@ -225,9 +225,8 @@ Module ModuleMain
             .RestoreDirectory = True
             .Filter = FileDialogFilter
             If .ShowDialog = Windows.Forms.DialogResult.OK And .FileName.Length > 0 Then
-                ' The stream type follows the current window title, not the new name chosen in the
-                ' dialog.
-                If GetActiveFileExtension.EndsWith(".rtf") Then
+                ' The stream type follows the new name chosen in the dialog.
+                If .FileName.ToLower.EndsWith(".rtf") Then
 
                     ActiveRichTextBox.SaveFile(.FileName, RichTextBoxStreamType.RichText)
                     ActiveMdiChildForm.Text = .FileName
@@ -254,7 +253,7 @@ Module ModuleMain
                 .Filter = FileDialogFilter
                 If ActiveMdiChildForm.Text.StartsWith("未命名文件") Then
                     If .ShowDialog = Windows.Forms.DialogResult.OK And .FileName.Length > 0 Then
-                        ActiveRichTextBox.SaveFile(.FileName, RichTextBoxStreamType.RichText)
+                        ActiveRichTextBox.SaveFile(.FileName, If(.FileName.ToLower.EndsWith(".rtf"), RichTextBoxStreamType.RichText, RichTextBoxStreamType.PlainText))
                         frmMain.tslblStatus.Text = "正在保存文件 " & .FileName
                         frmMain.tslblStatus.Text = "已保存文件 " & .FileName
                         frmMain.tmrChangeStatusText.Enabled = True
@@ -776,6 +775,11 @@ Module ModuleMain
             ' document is unchanged, and the old clipboard contents are still restored.
             If ActiveRichTextBox.CanPaste(dataformat) Then
                 ActiveRichTextBox.Paste(dataformat)
+            ElseIf img IsNot Nothing Then
+                ' Mono's RichTextBox pastes no bitmap, so there the picture goes in as RTF.
+                Dim png As New MemoryStream
+                img.Save(png, Imaging.ImageFormat.Png)
+                ActiveRichTextBox.SelectedRtf = "{\rtf1{\pict\pngblip " & BitConverter.ToString(png.ToArray).Replace("-", "") & "}}"
             End If
             Clipboard.SetDataObject(oldDataObj, True)
         End With

@@ -64,7 +64,8 @@ Partial Class frmMain
         If OpenFileStyle = FileOpenStyleIntegration Or (OpenFileStyle = FileOpenStyleExternalExceptionUseIntegeration And listed) Or (OpenFileStyle = FileOpenStyleExternalExceptionUseExternal And Not listed) Then
             OpenFile(path)
         Else
-            Process.Start(path)
+            ' 由系统为文件设定的程序打开(xdg-open)。
+            Process.Start("xdg-open", """" & path & """")
         End If
     End Sub
 

@@ -201,9 +201,8 @@ Module ModuleMain
         ' *" is written in place without a dialog.
         If (ActiveMdiChildForm.Text.StartsWith("未命名文件") Or ActiveMdiChildForm.Text.EndsWith(" *")) And ActiveMdiChildForm.Text.StartsWith("未命名文件") Then
             If Dialog.ShowDialog = Windows.Forms.DialogResult.OK And Dialog.FileName.Length > 0 Then
-                ' The title still holds the old name at this point, so the format follows it
-                ' rather than the name chosen in the dialog.
-                If GetActiveFileExtension.EndsWith(".rtf") Then
+                ' The format follows the name chosen in the dialog.
+                If Dialog.FileName.ToLower.EndsWith(".rtf") Then
                     ActiveRichTextBox.SaveFile(Dialog.FileName, RichTextBoxStreamType.RichText)
                 Else
                     ActiveRichTextBox.SaveFile(Dialog.FileName, RichTextBoxStreamType.PlainText)
@@ -241,9 +240,9 @@ Module ModuleMain
         Dialog.RestoreDirectory = True
         Dialog.Filter = ModuleMain.FileDialogFilter
 
-        ' As in SaveFile, the format follows the current title, not the name chosen in the dialog.
+        ' As in SaveFile, the format follows the name chosen in the dialog.
         If Dialog.ShowDialog = Windows.Forms.DialogResult.OK And Dialog.FileName.Length > 0 Then
-            If GetActiveFileExtension.EndsWith(".rtf") Then
+            If Dialog.FileName.ToLower.EndsWith(".rtf") Then
                 ActiveRichTextBox.SaveFile(Dialog.FileName, RichTextBoxStreamType.RichText)
                 ActiveMdiChildForm.Text = Dialog.FileName
             Else
@@ -274,9 +273,8 @@ Module ModuleMain
             If ActiveMdiChildForm.Text.StartsWith("未命名文件") Then
                 If Dialog.ShowDialog = Windows.Forms.DialogResult.OK And Dialog.FileName.Length > 0 Then
 
-                    ' Files saved through the dialog here are always written as rich text,
-                    ' whatever name is chosen.
-                    ActiveRichTextBox.SaveFile(Dialog.FileName, RichTextBoxStreamType.RichText)
+                    ' As in SaveFile, the format follows the name chosen in the dialog.
+                    ActiveRichTextBox.SaveFile(Dialog.FileName, If(Dialog.FileName.ToLower.EndsWith(".rtf"), RichTextBoxStreamType.RichText, RichTextBoxStreamType.PlainText))
 
                     frmMain.LabelStatus.Text = "正在保存文件 " + Dialog.FileName
                     frmMain.LabelStatus.Text = "已保存文件 " + Dialog.FileName
@@ -766,7 +764,14 @@ Module ModuleMain
         Clipboard.SetDataObject(Data, True)
         Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
         ' Paste runs only if the box accepts bitmaps; otherwise nothing is inserted.
-        If ActiveRichTextBox.CanPaste(Format) Then ActiveRichTextBox.Paste(Format)
+        If ActiveRichTextBox.CanPaste(Format) Then
+            ActiveRichTextBox.Paste(Format)
+        ElseIf Image IsNot Nothing Then
+            ' Mono's RichTextBox pastes no bitmap, so there the picture goes in as RTF.
+            Dim png As New IO.MemoryStream
+            Image.Save(png, ImageFormat.Png)
+            ActiveRichTextBox.SelectedRtf = "{\rtf1{\pict\pngblip " & BitConverter.ToString(png.ToArray).Replace("-", "") & "}}"
+        End If
         Clipboard.SetDataObject(oldData, True)
 
         Dialog = Nothing

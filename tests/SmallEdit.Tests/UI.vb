@@ -1,0 +1,172 @@
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs test code on one Windows Forms thread, where the programs' forms live as when they run,
+''' and answers the programs' modal dialogs with keys typed on the X display by xdotool.
+''' </summary>
+Friend Module UI
+    Private ReadOnly Pump As Form = StartPump()
+
+    Private Function StartPump() As Form
+        Dim ready As New ManualResetEvent(False)
+        Dim form As Form = Nothing
+        Dim thread As New Thread(Sub()
+                                     form = New Form()
+                                     Dim handle As IntPtr = form.Handle
+                                     ready.Set()
+                                     Application.Run()
+                                 End Sub)
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.IsBackground = True
+        thread.Start()
+        ready.WaitOne()
+        Return form
+    End Function
+
+    Private Stuck As Boolean
+
+    ''' <summary>
+    ''' Runs the action on the forms' thread and waits for it, a minute at the most: a dialog left
+    ''' open fails the test, and every test after it, at once.
+    ''' </summary>
+    Public Sub Run(ByVal action As Action)
+        If Stuck Then Throw New TimeoutException("an earlier test left a dialog open")
+        Dim failure As Exception = Nothing
+        Dim done As IAsyncResult = Pump.BeginInvoke(Sub()
+                                                        Try
+                                                            action()
+                                                        Catch ex As Exception
+                                                            failure = ex
+                                                        End Try
+                                                    End Sub)
+        If Not done.AsyncWaitHandle.WaitOne(60000) Then
+            Stuck = True
+            Throw New TimeoutException("a dialog stayed open")
+        End If
+        failure = If(failure, DialogFailure)
+        DialogFailure = Nothing
+        If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>On the forms' thread: lets the program's 10 ms timer set the commands' enabled state.</summary>
+    Public Sub Settle()
+        For i As Integer = 1 To 3
+            Thread.Sleep(30)
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>Lets the forms' timers and events run for a while.</summary>
+    Public Sub Wait(ByVal milliseconds As Integer)
+        Thread.Sleep(milliseconds)
+        Run(Sub() Application.DoEvents())
+    End Sub
+
+    Private ReadOnly Watches As New List(Of Windows.Forms.Timer)
+    Private DialogFailure As Exception
+
+    ''' <summary>Calls check on the forms' thread every 300 ms until it returns True or the test ends.</summary>
+    Private Sub Watch(ByVal check As Func(Of Boolean))
+        Dim timer As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler timer.Tick, Sub()
+                                   If check() Then timer.Dispose()
+                               End Sub
+        Watches.Add(timer)
+        timer.Start()
+    End Sub
+
+    ''' <summary>Stops the watches that a test left, so none acts on the next test.</summary>
+    Public Sub EndWatches()
+        Run(Sub()
+                Watches.ForEach(Sub(timer) timer.Dispose())
+                Watches.Clear()
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Answers the dialogs that the next calls open, one after another, as a user would: once a new
+    ''' window shows, xdotool types the answer into it and presses Enter.
+    ''' </summary>
+    Public Sub Answer(ByVal ParamArray answers As String())
+        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim pending As New Queue(Of String)(answers)
+        Watch(Function()
+                  Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(form) form.Visible AndAlso Not form.IsMdiChild AndAlso Not seen.Contains(form))
+                  If dialog Is Nothing Then Return False
+                  seen.Add(dialog)
+                  TypeText(pending.Dequeue())
+                  Return pending.Count = 0
+              End Function)
+    End Sub
+
+    ''' <summary>Types the text where the focus is, as a user would, then presses Enter.</summary>
+    Public Sub TypeText(ByVal text As String)
+        Process.Start("sh", "-c ""sleep 0.5; xdotool key ctrl+a; xdotool type --delay 20 '" & text & "'; xdotool key Return""")
+    End Sub
+
+    ''' <summary>Does the action on the dialog of type T that the next call opens, once it shows.</summary>
+    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+        Watch(Function()
+                  Dim dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(form) form.Visible)
+                  If dialog Is Nothing Then Return False
+                  Try
+                      action(dialog)
+                  Catch ex As Exception
+                      DialogFailure = ex
+                      dialog.Close()
+                  End Try
+                  Return True
+              End Function)
+    End Sub
+
+    ''' <summary>All the controls on a form, at any depth.</summary>
+    Public Function ControlsOf(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(child) {child}.Concat(ControlsOf(child)))
+    End Function
+
+    ''' <summary>Forgets the stored options, so a test starts from a machine that has none.</summary>
+    Public Sub ClearOptions()
+        Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("Software\SmallEdit\Options", False)
+    End Sub
+
+    Public Sub SetOption(ByVal name As String, ByVal value As String)
+        Microsoft.Win32.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", name, value)
+    End Sub
+
+    ''' <summary>Double-clicks a point of the screen as a user would.</summary>
+    Public Sub DoubleClick(ByVal point As Point)
+        Process.Start("xdotool", "mousemove " & point.X & " " & point.Y & " click --repeat 2 --delay 100 1").WaitForExit()
+        Wait(1500)
+    End Sub
+
+    ''' <summary>What the stand-ins in stubs/bin noted after the mark: the file view's program and the browser.</summary>
+    Public Function StandInLog() As String
+        Return If(File.Exists(StandInLogPath), File.ReadAllText(StandInLogPath), "")
+    End Function
+
+    Public Const StandInLogPath As String = "/tmp/smalledit-standin.log"
+
+    ''' <summary>Raises a control's event the way the control itself does, through its protected On... method.</summary>
+    Public Sub Raise(ByVal control As Object, ByVal method As String, ByVal e As EventArgs)
+        control.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
+
+    ''' <summary>A key pressed in a text box, as its KeyDown reports it.</summary>
+    Public Sub Press(ByVal box As Control, ByVal key As Keys)
+        Raise(box, "OnKeyDown", New KeyEventArgs(key))
+    End Sub
+
+    Public Function XsetQuery() As String
+        Dim xset As Process = Process.Start(New ProcessStartInfo("xset", "q") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return xset.StandardOutput.ReadToEnd()
+    End Function
+
+    Public Function NewFolder() As String
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "smalledit-tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(path)
+        Return path
+    End Function
+End Module
