@@ -730,10 +730,20 @@ Module ModuleMain
 
     Private Sub PrintDocument_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles PrintDocument.PrintPage
         Dim font As Font = frmMain.ActiveMdiChild.Controls("rtxmain").Font
-        Dim chars, lines As Integer
-        e.Graphics.MeasureString(PrintText, font, e.MarginBounds.Size, StringFormat.GenericTypographic, chars, lines)
-        e.Graphics.DrawString(PrintText.Substring(0, chars), font, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
-        PrintText = PrintText.Substring(chars)
+        ' 以磅为单位绘制(Mono 打印时文字总按磅定位)，页边距从百分之一英寸换算成磅。
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim area As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        Dim lineHeight As Single = font.GetHeight(e.Graphics)
+        Dim y As Single = area.Top
+        ' 逐行打印到页面写满；过长的行在页宽处折到下一行(量一行时留一行半的高度)。
+        Do While PrintText.Length > 0 And y + lineHeight <= area.Bottom
+            Dim line As String = PrintText.Split(vbLf)(0)
+            Dim chars, lines As Integer
+            e.Graphics.MeasureString(line, font, New SizeF(area.Width, lineHeight * 1.5F), StringFormat.GenericTypographic, chars, lines)
+            e.Graphics.DrawString(line.Substring(0, Math.Min(chars, line.Length)), font, Brushes.Black, area.Left, y, StringFormat.GenericTypographic)
+            PrintText = PrintText.Substring(If(chars >= line.Length, Math.Min(line.Length + 1, PrintText.Length), Math.Max(chars, 1)))
+            y += lineHeight
+        Loop
         e.HasMorePages = PrintText.Length > 0
     End Sub
 

@@ -203,6 +203,67 @@ Public Class SmallEditTests
     End Sub
 #End Region
 
+#Region "打印"
+    Private Function Lines(ByVal count As Integer) As String
+        Return String.Join(vbLf, Enumerable.Range(1, count).Select(Function(n) "line " & n))
+    End Function
+
+    Private Shared Function PreviewPages(ByVal preview As PrintPreviewDialog) As Printing.PreviewPageInfo()
+        Return GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(preview.PrintPreviewControl)
+    End Function
+
+    <Fact>
+    Public Sub PrintWritesTheDocumentAcrossPages()
+        Dim start As Date = Date.Now
+        Run(Sub()
+                NewDocument(Lines(150))
+                Answer("")
+                Main.tsbPrint.PerformClick()
+            End Sub)
+        Dim printed As String = PrintedSince(start)
+        Assert.Matches("Pages:\s+[2-9]", Output("pdfinfo", printed))
+        Assert.Equal(Lines(150), Output("pdftotext", """" & printed & """ -").Replace(vbLf & vbLf, vbLf).Trim(ChrW(12), ChrW(10)).Replace(ChrW(12), ""))
+    End Sub
+
+    <Fact>
+    Public Sub PrintPreviewShowsThePagesAndAnEmptyDocumentAsOneBlankPageOrNone()
+        Dim counts As New List(Of Integer)
+        Run(Sub()
+                For Each text As String In {Lines(150), ""}
+                    NewDocument(text)
+                    WhenShown(Of PrintPreviewDialog)(Sub(preview)
+                                                         For i As Integer = 1 To 20
+                                                             Application.DoEvents()
+                                                             Threading.Thread.Sleep(50)
+                                                         Next
+                                                         counts.Add(PreviewPages(preview).Length)
+                                                         preview.Close()
+                                                     End Sub)
+                    Main.tsmiFilePrintPreview.PerformClick()
+                Next
+            End Sub)
+        Assert.True(counts(0) > 1)
+        Assert.InRange(counts(1), 0, 1)
+    End Sub
+
+    <Fact>
+    Public Sub PageSetupLandscapeTurnsThePrintedPages()
+        Dim start As Date = Date.Now
+        Run(Sub()
+                NewDocument("landscape")
+                WhenDialog(Sub(setup)
+                               ControlsOf(setup).OfType(Of RadioButton)().First(Function(radio) radio.Text.Replace("&", "") = "Landscape").Checked = True
+                               ControlsOf(setup).OfType(Of Button)().First(Function(button) button.Text.Replace("&", "") = "OK").PerformClick()
+                           End Sub)
+                Main.tsmiFilePageSetting.PerformClick()
+                Answer("")
+                Main.tsmiFilePrint.PerformClick()
+            End Sub)
+        Dim size As Match = Regex.Match(Output("pdfinfo", PrintedSince(start)), "Page size:\s+([\d.]+) x ([\d.]+)")
+        Assert.True(CDbl(size.Groups(1).Value) > CDbl(size.Groups(2).Value))
+    End Sub
+#End Region
+
 #Region "编辑"
     <Fact>
     Public Sub UndoAndRedoAnEdit()

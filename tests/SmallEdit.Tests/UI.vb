@@ -122,6 +122,42 @@ Friend Module UI
               End Function)
     End Sub
 
+    ''' <summary>Does the action on the next new window that shows, a dialog of the program's or of Mono's.</summary>
+    Public Sub WhenDialog(ByVal action As Action(Of Form))
+        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Watch(Function()
+                  Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(form) form.Visible AndAlso Not form.IsMdiChild AndAlso Not seen.Contains(form))
+                  If dialog Is Nothing Then Return False
+                  Try
+                      action(dialog)
+                  Catch ex As Exception
+                      DialogFailure = ex
+                      dialog.Close()
+                  End Try
+                  Return True
+              End Function)
+    End Sub
+
+    ''' <summary>The newest PDF file that the stand-in printer wrote after the given time, waiting for it.</summary>
+    Public Function PrintedSince(ByVal start As Date) As String
+        Dim folder As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        For i As Integer = 1 To 40
+            Dim printed As String = If(Directory.Exists(folder), Directory.GetFiles(folder, "*.pdf").Where(Function(path) File.GetLastWriteTime(path) >= start).OrderBy(Function(path) File.GetLastWriteTime(path)).LastOrDefault(), Nothing)
+            If printed IsNot Nothing Then
+                Thread.Sleep(500)
+                Return printed
+            End If
+            Thread.Sleep(500)
+        Next
+        Throw New TimeoutException("nothing was printed")
+    End Function
+
+    ''' <summary>What a command prints.</summary>
+    Public Function Output(ByVal command As String, ByVal arguments As String) As String
+        Dim started As Process = Process.Start(New ProcessStartInfo(command, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return started.StandardOutput.ReadToEnd()
+    End Function
+
     ''' <summary>All the controls on a form, at any depth.</summary>
     Public Function ControlsOf(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(child) {child}.Concat(ControlsOf(child)))
@@ -160,8 +196,7 @@ Friend Module UI
     End Sub
 
     Public Function XsetQuery() As String
-        Dim xset As Process = Process.Start(New ProcessStartInfo("xset", "q") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Return xset.StandardOutput.ReadToEnd()
+        Return Output("xset", "q")
     End Function
 
     Public Function NewFolder() As String
