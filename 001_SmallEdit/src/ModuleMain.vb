@@ -726,9 +726,13 @@ Module ModuleMain
 
     Public Sub PrintPreview()
         'Description:打印预览。
+        ' Under Mono a print or preview leaves a controller on the document that keeps the next
+        ' preview from its pages and the next print from the printer: each starts from the standard one.
+        PrintDocument.PrintController = New StandardPrintController
         Using dialog As New PrintPreviewDialog With {.Document = PrintDocument}
             dialog.ShowDialog()
         End Using
+        PrintDocument.PrintController = New StandardPrintController
     End Sub
     'Description:打印预览。
 

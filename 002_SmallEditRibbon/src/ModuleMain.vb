@@ -719,9 +719,13 @@ Module ModuleMain
 
     ' 打印预览
     Public Sub PrintPreview()
+        ' Under Mono a print or preview leaves a controller on the document that keeps the next
+        ' preview from its pages and the next print from the printer: each starts from the standard one.
+        PrintDocument.PrintController = New Printing.StandardPrintController
         Using dialog As New PrintPreviewDialog With {.Document = PrintDocument}
             dialog.ShowDialog()
         End Using
+        PrintDocument.PrintController = New Printing.StandardPrintController
     End Sub
 
     Private Sub PrintDocument_BeginPrint(ByVal sender As Object, ByVal e As Printing.PrintEventArgs) Handles PrintDocument.BeginPrint

@@ -232,17 +232,18 @@ Public Class SmallEditTests
                 For Each text As String In {Lines(150), ""}
                     NewDocument(text)
                     WhenShown(Of PrintPreviewDialog)(Sub(preview)
-                                                         For i As Integer = 1 To 20
+                                                         For i As Integer = 1 To 50
                                                              Application.DoEvents()
-                                                             Threading.Thread.Sleep(50)
+                                                             If If(PreviewPages(preview), {}).Length > 0 Then Exit For
+                                                             Threading.Thread.Sleep(100)
                                                          Next
-                                                         counts.Add(PreviewPages(preview).Length)
+                                                         counts.Add(If(PreviewPages(preview), {}).Length)
                                                          preview.Close()
                                                      End Sub)
                     Main.tsmiFilePrintPreview.PerformClick()
                 Next
             End Sub)
-        Assert.True(counts(0) > 1)
+        Assert.True(counts(0) > 1, String.Join(",", counts))
         Assert.InRange(counts(1), 0, 1)
     End Sub
 
