@@ -122,6 +122,7 @@ Partial Public Class frmMain
             ComboFontStyle.Items.Add(family.Name)
         Next
         LoadFileView()
+        LabelUserName.Text = My.Computer.Name & "\" & Environment.UserName
         Me.TopMost = If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", Nothing), False)
         If If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", Nothing), False) Then NewDoc()
         ToolBarButtonAndMenuItemEnabled(Me.ActiveMdiChild IsNot Nothing)
@@ -161,6 +162,10 @@ Partial Public Class frmMain
 
     Private Sub StartButtonItemSaveAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartButtonItemSaveAll.Click
         SaveAllFile()
+    End Sub
+
+    Private Sub StartButtonItemPageSetting_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartButtonItemPageSetting.Click
+        PageSetting()
     End Sub
 
     Private Sub StartButtonItemPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartButtonItemPrint.Click, TopButtonPrint.Click

@@ -82,6 +82,7 @@ Partial Class frmMain
         Me.StartButtonItemSave = New DevComponents.DotNetBar.ButtonItem()
         Me.StartButtonItemSaveAs = New DevComponents.DotNetBar.ButtonItem()
         Me.StartButtonItemSaveAll = New DevComponents.DotNetBar.ButtonItem()
+        Me.StartButtonItemPageSetting = New DevComponents.DotNetBar.ButtonItem()
         Me.StartButtonItemPrint = New DevComponents.DotNetBar.ButtonItem()
         Me.StartButtonItemPrintPreview = New DevComponents.DotNetBar.ButtonItem()
         Me.StartButtonItemDeleteFileFormDisk = New DevComponents.DotNetBar.ButtonItem()
@@ -108,6 +109,7 @@ Partial Class frmMain
         Me.LabelCapsLock = New DevComponents.DotNetBar.ButtonItem()
         Me.LabelNumber = New DevComponents.DotNetBar.ButtonItem()
         Me.LabelInsert = New DevComponents.DotNetBar.ButtonItem()
+        Me.LabelUserName = New DevComponents.DotNetBar.LabelItem()
         Me.LabelTimeAndDate = New DevComponents.DotNetBar.LabelItem()
         Me.SliderZoom = New DevComponents.DotNetBar.SliderItem()
         Me.SuperTooltip = New DevComponents.DotNetBar.SuperTooltip()
@@ -241,11 +243,12 @@ Partial Class frmMain
         Me.StartButtonItemSave.Text = "保存"
         Me.StartButtonItemSaveAs.Text = "另存为..."
         Me.StartButtonItemSaveAll.Text = "全部保存"
+        Me.StartButtonItemPageSetting.Text = "页面设置..."
         Me.StartButtonItemPrint.Text = "打印..."
         Me.StartButtonItemPrintPreview.Text = "打印预览..."
         Me.StartButtonItemDeleteFileFormDisk.Text = "从硬盘上删除此文件..."
         Me.ItemContainerStartButtonLeft.LayoutOrientation = DevComponents.DotNetBar.eOrientation.Vertical
-        Me.ItemContainerStartButtonLeft.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.StartButtonItemNew, Me.StartButtonItemOpen, Me.StartButtonItemSave, Me.StartButtonItemSaveAs, Me.StartButtonItemSaveAll, Me.StartButtonItemPrint, Me.StartButtonItemPrintPreview, Me.StartButtonItemDeleteFileFormDisk})
+        Me.ItemContainerStartButtonLeft.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.StartButtonItemNew, Me.StartButtonItemOpen, Me.StartButtonItemSave, Me.StartButtonItemSaveAs, Me.StartButtonItemSaveAll, Me.StartButtonItemPageSetting, Me.StartButtonItemPrint, Me.StartButtonItemPrintPreview, Me.StartButtonItemDeleteFileFormDisk})
         Me.StartButtonRecentDoc.Text = "最近使用的文档"
         Me.GalleryContainerStartButtonRight.LayoutOrientation = DevComponents.DotNetBar.eOrientation.Vertical
         Me.GalleryContainerStartButtonRight.SubItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StartButtonRecentDoc})
@@ -312,13 +315,14 @@ Partial Class frmMain
         Me.LabelCapsLock.Text = "大写"
         Me.LabelNumber.Text = "数字"
         Me.LabelInsert.Text = "插入"
+        Me.LabelUserName.Text = "计算机名\用户名"
         Me.LabelTimeAndDate.Text = "时间和日期"
         Me.SliderZoom.Maximum = 200
         Me.SliderZoom.Minimum = 10
         Me.SliderZoom.Value = 100
         Me.SliderZoom.Text = "100%"
         Me.StatusBar.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.StatusBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LabelStatus, Me.LabelCapsLock, Me.LabelNumber, Me.LabelInsert, Me.LabelTimeAndDate, Me.SliderZoom})
+        Me.StatusBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LabelStatus, Me.LabelCapsLock, Me.LabelNumber, Me.LabelInsert, Me.LabelUserName, Me.LabelTimeAndDate, Me.SliderZoom})
         Me.StatusBar.Name = "StatusBar"
         Me.StatusBar.Size = New System.Drawing.Size(925, 28)
         '
@@ -365,7 +369,9 @@ Partial Class frmMain
     Friend WithEvents TextBoxSuperScript As DevComponents.DotNetBar.TextBoxItem
     Friend WithEvents ButtonSubScript As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents TextBoxSubScript As DevComponents.DotNetBar.TextBoxItem
+    Friend WithEvents LabelUserName As DevComponents.DotNetBar.LabelItem
     Friend WithEvents LabelTimeAndDate As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents StartButtonItemPageSetting As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents tvwFile As System.Windows.Forms.TreeView
     Friend WithEvents imgFileXP As System.Windows.Forms.ImageList
     Friend WithEvents imgFileClassic As System.Windows.Forms.ImageList

@@ -57,6 +57,7 @@ Public Class SmallEditRibbonTests
         Run(Sub()
                 Assert.Equal("/", Main.tvwFile.Nodes(0).Text)
                 Assert.Equal(FontFamily.Families.Length, Main.ComboFontStyle.Items.Count)
+                Assert.Equal(Environment.MachineName & "\" & Environment.UserName, Main.LabelUserName.Text)
                 Assert.True(Main.RibbonTabHome.Checked And Main.RibbonPanel1.Visible And Not Main.RibbonPanel2.Visible)
                 Assert.False(Main.TopButtonSave.Enabled Or Main.RibbonBarFormat.Enabled)
             End Sub)
@@ -166,6 +167,19 @@ Public Class SmallEditRibbonTests
             End Sub)
         Assert.True(shown)
         Assert.Equal("ribbon print", Output("pdftotext", """" & PrintedSince(start) & """ -").Trim(ChrW(12), ChrW(10)))
+    End Sub
+
+    <Fact>
+    Public Sub PageSetupLandscapeTurnsThePrintedPages()
+        Dim start As Date = Date.Now
+        Run(Sub()
+                NewDocument("landscape")
+                ChooseLandscape()
+                Main.StartButtonItemPageSetting.PerformClick()
+                Answer("")
+                Main.StartButtonItemPrint.PerformClick()
+            End Sub)
+        Assert.True(IsLandscape(PrintedSince(start)))
     End Sub
 
     <Fact>

@@ -252,16 +252,12 @@ Public Class SmallEditTests
         Dim start As Date = Date.Now
         Run(Sub()
                 NewDocument("landscape")
-                WhenDialog(Sub(setup)
-                               ControlsOf(setup).OfType(Of RadioButton)().First(Function(radio) radio.Text.Replace("&", "") = "Landscape").Checked = True
-                               ControlsOf(setup).OfType(Of Button)().First(Function(button) button.Text.Replace("&", "") = "OK").PerformClick()
-                           End Sub)
+                ChooseLandscape()
                 Main.tsmiFilePageSetting.PerformClick()
                 Answer("")
                 Main.tsmiFilePrint.PerformClick()
             End Sub)
-        Dim size As Match = Regex.Match(Output("pdfinfo", PrintedSince(start)), "Page size:\s+([\d.]+) x ([\d.]+)")
-        Assert.True(CDbl(size.Groups(1).Value) > CDbl(size.Groups(2).Value))
+        Assert.True(IsLandscape(PrintedSince(start)))
     End Sub
 #End Region
 

@@ -152,6 +152,20 @@ Friend Module UI
         Throw New TimeoutException("nothing was printed")
     End Function
 
+    ''' <summary>Chooses landscape in the page setup dialog that the next call opens.</summary>
+    Public Sub ChooseLandscape()
+        WhenDialog(Sub(setup)
+                       ControlsOf(setup).OfType(Of RadioButton)().First(Function(radio) radio.Text.Replace("&", "") = "Landscape").Checked = True
+                       ControlsOf(setup).OfType(Of Button)().First(Function(button) button.Text.Replace("&", "") = "OK").PerformClick()
+                   End Sub)
+    End Sub
+
+    ''' <summary>Whether the pages of a printed PDF file are wider than they are high.</summary>
+    Public Function IsLandscape(ByVal printed As String) As Boolean
+        Dim size As Match = Regex.Match(Output("pdfinfo", printed), "Page size:\s+([\d.]+) x ([\d.]+)")
+        Return CDbl(size.Groups(1).Value) > CDbl(size.Groups(2).Value)
+    End Function
+
     ''' <summary>What a command prints.</summary>
     Public Function Output(ByVal command As String, ByVal arguments As String) As String
         Dim started As Process = Process.Start(New ProcessStartInfo(command, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
