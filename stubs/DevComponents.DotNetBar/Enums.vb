@@ -1,6 +1,5 @@
 ' Stand-in for the enums of DevComponents DotNetBar (not to be had here): only the values the two programs name.
 Public Enum eTabCloseButtonPosition
-    Left
     Right
 End Enum
 
@@ -18,7 +17,6 @@ End Enum
 
 Public Enum eDotNetBarStyle
     Office2003
-    Office2007
 End Enum
 
 Public Enum eShortcut
