@@ -5,6 +5,9 @@ Partial Public Class frmMain
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
 
     Dim ActiveRichTextBox As RichTextBox
+    Private RenameFileOrDirOldName As String                                        'Windows系统文件\文件夹重命名前文件(夹)旧名称
+    Private IsShowVolumeLabel As Boolean                                            '是否显示卷标
+    Private OpenFileStyle As String                                                 'Windows系统文件\文件夹打开方式
 
     Private Sub TextBoxZoom_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TextBoxZoom.KeyDown
         ' This needs an active MDI child holding a control named rtxmain. It runs before the Try,

@@ -45,12 +45,6 @@ Public Class SmallEditRibbonTests
         Settle()
     End Sub
 
-    Private Function TextFile(ByVal name As String, ByVal text As String) As String
-        Dim path As String = IO.Path.Combine(NewFolder(), name)
-        File.WriteAllText(path, text)
-        Return path
-    End Function
-
 #Region "文件"
     <Fact>
     Public Sub StartShowsTheRibbonFileViewAndFontsWithNoDocumentOpen()
@@ -455,30 +449,18 @@ Public Class SmallEditRibbonTests
             End Sub)
     End Sub
 
-    Private Function ExpandTo(ByVal path As String) As TreeNode
-        Dim node As TreeNode = Main.tvwFile.Nodes(0)
-        node.Expand()
-        For Each part As String In path.Split("/"c).Where(Function(name) name <> "")
-            node = node.Nodes.Cast(Of TreeNode)().First(Function(child) child.Text = part)
-            node.Expand()
-        Next
-        Return node
-    End Function
-
     <Fact>
     Public Sub FileViewOpensAndRenamesFiles()
         Dim path As String = TextFile("tree.txt", "from the tree")
         Dim point As Point
         Run(Sub()
-                Dim node As TreeNode = ExpandTo(path)
-                Assert.StartsWith("大小: 13 字节", node.ToolTipText)
-                node.EnsureVisible()
-                point = Main.tvwFile.PointToScreen(New Point(node.Bounds.X + 5, node.Bounds.Y + node.Bounds.Height \ 2))
+                point = NodePoint(Main.tvwFile, path)
+                Assert.StartsWith("大小: 13 字节", ExpandTo(Main.tvwFile, path).ToolTipText)
             End Sub)
         DoubleClick(point)
         Run(Sub()
                 Assert.Equal(path, Main.ActiveMdiChild.Text)
-                ExpandTo(path).BeginEdit()
+                ExpandTo(Main.tvwFile, path).BeginEdit()
                 TypeText("renamed.txt")
             End Sub)
         Wait(3000)
@@ -493,11 +475,7 @@ Public Class SmallEditRibbonTests
         Restart()
         Dim before As Integer = StandInLog().Length
         Dim point As Point
-        Run(Sub()
-                Dim node As TreeNode = ExpandTo(path)
-                node.EnsureVisible()
-                point = Main.tvwFile.PointToScreen(New Point(node.Bounds.X + 5, node.Bounds.Y + node.Bounds.Height \ 2))
-            End Sub)
+        Run(Sub() point = NodePoint(Main.tvwFile, path))
         DoubleClick(point)
         Run(Sub() Assert.Null(Main.ActiveMdiChild))
         Assert.Equal("xdg-open " & path, StandInLog().Substring(before).Trim())

@@ -42,12 +42,6 @@ Public Class SmallEditTests
         Settle()
     End Sub
 
-    Private Function TextFile(ByVal name As String, ByVal text As String) As String
-        Dim path As String = IO.Path.Combine(NewFolder(), name)
-        File.WriteAllText(path, text)
-        Return path
-    End Function
-
 #Region "文件"
     <Fact>
     Public Sub StartShowsTheFileViewFontsAndUserWithNoDocumentOpen()
@@ -562,22 +556,12 @@ Public Class SmallEditTests
             End Sub)
     End Sub
 
-    Private Function ExpandTo(ByVal path As String) As TreeNode
-        Dim node As TreeNode = Main.tvwFile.Nodes(0)
-        node.Expand()
-        For Each part As String In path.Split("/"c).Where(Function(name) name <> "")
-            node = node.Nodes.Cast(Of TreeNode)().First(Function(child) child.Text = part)
-            node.Expand()
-        Next
-        Return node
-    End Function
-
     <Fact>
     Public Sub FileViewListsFoldersAndFilesWithTheirDetails()
         Dim path As String = TextFile("seen.txt", "12345")
         Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(path), "sub"))
         Run(Sub()
-                Dim folder As TreeNode = ExpandTo(IO.Path.GetDirectoryName(path))
+                Dim folder As TreeNode = ExpandTo(Main.tvwFile, IO.Path.GetDirectoryName(path))
                 Assert.Equal({"sub", "seen.txt"}, folder.Nodes.Cast(Of TreeNode).Select(Function(node) node.Text))
                 Assert.Equal(5, folder.ImageIndex)
                 Assert.Equal(4, folder.Nodes(0).ImageIndex)
@@ -589,11 +573,7 @@ Public Class SmallEditTests
 
     Private Function DoubleClickFile(ByVal path As String) As Form
         Dim point As Point
-        Run(Sub()
-                Dim node As TreeNode = ExpandTo(path)
-                node.EnsureVisible()
-                point = Main.tvwFile.PointToScreen(New Point(node.Bounds.X + 5, node.Bounds.Y + node.Bounds.Height \ 2))
-            End Sub)
+        Run(Sub() point = NodePoint(Main.tvwFile, path))
         DoubleClick(point)
         Dim opened As Form = Nothing
         Run(Sub() opened = Main.ActiveMdiChild)
@@ -621,7 +601,7 @@ Public Class SmallEditTests
     Public Sub RenamingALabelRenamesTheFileOnDisk()
         Dim path As String = TextFile("old.txt", "x")
         Run(Sub()
-                Dim node As TreeNode = ExpandTo(path)
+                Dim node As TreeNode = ExpandTo(Main.tvwFile, path)
                 node.BeginEdit()
                 TypeText("new.txt")
             End Sub)

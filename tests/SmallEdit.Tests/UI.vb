@@ -213,6 +213,30 @@ Friend Module UI
         Return Output("xset", "q")
     End Function
 
+    Public Function TextFile(ByVal name As String, ByVal text As String) As String
+        Dim path As String = IO.Path.Combine(NewFolder(), name)
+        File.WriteAllText(path, text)
+        Return path
+    End Function
+
+    ''' <summary>Expands the file view's nodes from the drive down to the path, and returns its node.</summary>
+    Public Function ExpandTo(ByVal tree As TreeView, ByVal path As String) As TreeNode
+        Dim node As TreeNode = tree.Nodes(0)
+        node.Expand()
+        For Each part As String In path.Split("/"c).Where(Function(name) name <> "")
+            node = node.Nodes.Cast(Of TreeNode)().First(Function(child) child.Text = part)
+            node.Expand()
+        Next
+        Return node
+    End Function
+
+    ''' <summary>Where on the screen a user double-clicks the node of the path.</summary>
+    Public Function NodePoint(ByVal tree As TreeView, ByVal path As String) As Point
+        Dim node As TreeNode = ExpandTo(tree, path)
+        node.EnsureVisible()
+        Return tree.PointToScreen(New Point(node.Bounds.X + 5, node.Bounds.Y + node.Bounds.Height \ 2))
+    End Function
+
     Public Function NewFolder() As String
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "smalledit-tests", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(path)
