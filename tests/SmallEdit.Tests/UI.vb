@@ -91,15 +91,10 @@ Friend Module UI
     ''' window shows, xdotool types the answer into it and presses Enter.
     ''' </summary>
     Public Sub Answer(ByVal ParamArray answers As String())
-        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim pending As New Queue(Of String)(answers)
-        Watch(Function()
-                  Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(form) form.Visible AndAlso Not form.IsMdiChild AndAlso Not seen.Contains(form))
-                  If dialog Is Nothing Then Return False
-                  seen.Add(dialog)
-                  TypeText(pending.Dequeue())
-                  Return pending.Count = 0
-              End Function)
+        WhenDialog(Sub(dialog)
+                       TypeText(answers(0))
+                       If answers.Length > 1 Then Answer(answers.Skip(1).ToArray())
+                   End Sub)
     End Sub
 
     ''' <summary>Types the text where the focus is, as a user would, then presses Enter.</summary>
@@ -109,22 +104,12 @@ Friend Module UI
 
     ''' <summary>Does the action on the dialog of type T that the next call opens, once it shows.</summary>
     Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
-        Watch(Function()
-                  Dim dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(form) form.Visible)
-                  If dialog Is Nothing Then Return False
-                  Try
-                      action(dialog)
-                  Catch ex As Exception
-                      DialogFailure = ex
-                      dialog.Close()
-                  End Try
-                  Return True
-              End Function)
+        WhenDialog(Sub(dialog) action(DirectCast(dialog, T)))
     End Sub
 
     ''' <summary>Does the action on the next new window that shows, a dialog of the program's or of Mono's.</summary>
     Public Sub WhenDialog(ByVal action As Action(Of Form))
-        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)().Where(Function(form) form.Visible))
         Watch(Function()
                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(form) form.Visible AndAlso Not form.IsMdiChild AndAlso Not seen.Contains(form))
                   If dialog Is Nothing Then Return False
