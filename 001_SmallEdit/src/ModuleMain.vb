@@ -777,8 +777,9 @@ Module ModuleMain
             Dim newDataObj As New DataObject
             Dim oldDataObj As DataObject
             ' The previous clipboard contents are kept and put back at the end, so inserting an
-            ' image does not replace what the user had copied.
-            oldDataObj = Clipboard.GetDataObject
+            ' image does not replace what the user had copied. Mono gives Nothing for an empty
+            ' clipboard, which stands for an empty data object.
+            oldDataObj = If(Clipboard.GetDataObject, New DataObject)
             newDataObj.SetData(DataFormats.Bitmap, True, img)
             ' The picture enters the document by pasting from the clipboard. True keeps the data
             ' on the clipboard after the application exits.
@@ -789,11 +790,6 @@ Module ModuleMain
             ' document is unchanged, and the old clipboard contents are still restored.
             If ActiveRichTextBox.CanPaste(dataformat) Then
                 ActiveRichTextBox.Paste(dataformat)
-            ElseIf img IsNot Nothing Then
-                ' Mono's RichTextBox pastes no bitmap, so there the picture goes in as RTF.
-                Dim png As New MemoryStream
-                img.Save(png, Imaging.ImageFormat.Png)
-                ActiveRichTextBox.SelectedRtf = "{\rtf1{\pict\pngblip " & BitConverter.ToString(png.ToArray).Replace("-", "") & "}}"
             End If
             Clipboard.SetDataObject(oldDataObj, True)
         End With

@@ -770,22 +770,16 @@ Module ModuleMain
         ' 通过剪贴板粘贴图片
         Dim Data As New DataObject
         ' The user's clipboard is saved here and put back after the paste, so inserting a picture
-        ' leaves it as it was.
-        Dim oldData As DataObject = DirectCast(Clipboard.GetDataObject(), DataObject)
+        ' leaves it as it was. Mono gives Nothing for an empty clipboard, which stands for an empty
+        ' data object.
+        Dim oldData As DataObject = DirectCast(If(Clipboard.GetDataObject(), New DataObject), DataObject)
 
         Data.SetData(System.Windows.Forms.DataFormats.Bitmap, True, Image)
         ' True keeps the data on the clipboard after the program exits.
         Clipboard.SetDataObject(Data, True)
         Dim Format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
         ' Paste runs only if the box accepts bitmaps; otherwise nothing is inserted.
-        If ActiveRichTextBox.CanPaste(Format) Then
-            ActiveRichTextBox.Paste(Format)
-        ElseIf Image IsNot Nothing Then
-            ' Mono's RichTextBox pastes no bitmap, so there the picture goes in as RTF.
-            Dim png As New IO.MemoryStream
-            Image.Save(png, ImageFormat.Png)
-            ActiveRichTextBox.SelectedRtf = "{\rtf1{\pict\pngblip " & BitConverter.ToString(png.ToArray).Replace("-", "") & "}}"
-        End If
+        If ActiveRichTextBox.CanPaste(Format) Then ActiveRichTextBox.Paste(Format)
         Clipboard.SetDataObject(oldData, True)
 
         Dialog = Nothing

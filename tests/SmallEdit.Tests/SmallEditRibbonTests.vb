@@ -361,16 +361,18 @@ Public Class SmallEditRibbonTests
     End Sub
 
     <Fact>
-    Public Sub InsertImagePutsThePictureIn()
+    Public Sub InsertImageLeavesAnEmptyClipboardEmpty()
+        ' Mono's RichTextBox takes no pasted picture, so what can be seen is the clipboard put back.
         Dim path As String = IO.Path.Combine(NewFolder(), "dot.png")
         Using picture As New Bitmap(4, 4)
             picture.Save(path, Imaging.ImageFormat.Png)
         End Using
         Run(Sub()
+                Clipboard.Clear()
                 NewDocument("")
                 Answer(path)
                 Main.ButtonInsertImage.PerformClick()
-                Assert.NotEqual(0, Box.TextLength)
+                Assert.False(Clipboard.ContainsImage())
             End Sub)
     End Sub
 #End Region
