@@ -376,13 +376,17 @@ Public Class SmallEditTests
 
 #Region "格式"
     <Fact>
-    Public Sub FontDialogAppliesTheChosenFont()
+    Public Sub FontAndColourDialogsApplyToTheSelection()
         Run(Sub()
                 NewDocument("font")
                 Main.tsmiEditAllSelect.PerformClick()
                 Answer("")
                 Main.tsbFont.PerformClick()
                 Assert.Equal(Box.SelectionFont.Name, Main.tscmbFontStyle.Text)
+                Main.ColorDialog.Color = Color.Red
+                Answer("")
+                Main.tsmiFormatFontColor.PerformClick()
+                Assert.Equal(Main.ColorDialog.Color.ToArgb(), Box.SelectionColor.ToArgb())
             End Sub)
     End Sub
 
