@@ -102,9 +102,7 @@ Module ModuleMain
             .RestoreDirectory = True
             .Filter = FileDialogFilter
             If .ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                ' This test is case-sensitive, unlike GetActiveFileExtension, so a file ending in
-                ' ".RTF" loads as plain text.
-                If .FileName.EndsWith(".rtf") Then
+                If .FileName.ToLower.EndsWith(".rtf") Then
                     NewDoc()
                     NewForm.rtxMain.LoadFile(.FileName, RichTextBoxStreamType.RichText)
                     NewForm.Text = .FileName
@@ -144,7 +142,7 @@ Module ModuleMain
 
     Public Sub OpenFile(ByVal Path As String)
         'Description:以一个即有文件的路径打开文件。
-        If Path.EndsWith(".rtf") Then
+        If Path.ToLower.EndsWith(".rtf") Then
             NewDoc()
             NewForm.rtxMain.LoadFile(Path, RichTextBoxStreamType.RichText)
             NewForm.Text = Path

@@ -215,7 +215,7 @@ Partial Public Class frmMain
         ActiveRichTextBox.ZoomFactor = sender.Text.TrimEnd("%"c) / 100
     End Sub
 
-    Private Sub tstxtZoom_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles tstxtZoom.KeyDown
+    Private Sub tstxtZoom_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles tstxtZoom.KeyUp
         If e.KeyCode <> Keys.Enter Then Exit Sub
         Dim zoompercent As Single
         If Single.TryParse(tstxtZoom.Text, zoompercent) AndAlso zoompercent < 6400 And zoompercent > 1.5625 Then

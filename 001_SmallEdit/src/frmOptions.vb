@@ -95,9 +95,10 @@ Public Class frmOptions
             chkTopMostForm.Checked = EditStyle
             chkWordWrap.Checked = WordWrap
             chkNewFileWhenStart.Checked = NewFileWhenStart
-            ' Booleans are stored as the strings "True"/"False" and converted back implicitly.
-            chkFileVolumeLabel.Checked = FileVolumeLabel
-            chkFileToopTips.Checked = FileToopTips
+            ' Booleans are stored as the strings "True"/"False" and converted back implicitly; an
+            ' absent value reads as unchecked.
+            chkFileVolumeLabel.Checked = If(FileVolumeLabel, "False")
+            chkFileToopTips.Checked = If(FileToopTips, "False")
             Select Case Style
                 Case "Office2003"
                     rdoStyleOffice2003.Checked = True

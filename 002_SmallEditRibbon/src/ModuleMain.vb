@@ -107,8 +107,7 @@ Module ModuleMain
         Dialog.Filter = ModuleMain.FileDialogFilter
 
         If Dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' EndsWith here is case-sensitive, so a file named "A.RTF" is loaded as plain text.
-            If Dialog.FileName.EndsWith(".rtf") Then
+            If Dialog.FileName.ToLower.EndsWith(".rtf") Then
                 NewDoc()
                 NewForm.rtxMain.LoadFile(Dialog.FileName, RichTextBoxStreamType.RichText)
                 NewForm.Text = Dialog.FileName
@@ -151,7 +150,7 @@ Module ModuleMain
     End Sub
 
     Public Sub OpenFile(ByVal Path As String)
-        If Path.EndsWith(".rtf") Then
+        If Path.ToLower.EndsWith(".rtf") Then
             NewDoc()
             NewForm.rtxMain.LoadFile(Path, RichTextBoxStreamType.RichText)
             NewForm.Text = Path

@@ -118,8 +118,8 @@ Public Class frmOptions
             chkTopMostForm.Checked = varTopMostForm
             chkWordWrap.Checked = varWordWrap
             chkNewFileWhenStart.Checked = varNewFileWhenStart
-            chkFileVolumeLabel.Checked = varFileVolumeLabel
-            chkFileToopTips.Checked = varFileToopTips
+            chkFileVolumeLabel.Checked = If(varFileVolumeLabel, "False")
+            chkFileToopTips.Checked = If(varFileToopTips, "False")
 
             'Style
             Select Case varStyle

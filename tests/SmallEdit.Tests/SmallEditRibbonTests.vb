@@ -100,6 +100,22 @@ Public Class SmallEditRibbonTests
     End Sub
 
     <Fact>
+    Public Sub AnUpperCaseRtfOpensAndSavesAsRichText()
+        Dim path As String = TextFile("X.RTF", "{\rtf1\ansi X {\b bold}\par}")
+        Dim other As String = TextFile("Y.RTF", "{\rtf1\ansi Y}")
+        Run(Sub()
+                Open(other)
+                Assert.Equal("Y", Box.Text.Trim())
+                Answer(path)
+                Main.TopButtonOpen.PerformClick()
+                Assert.Equal("X bold", Box.Text.Trim())
+                Main.StartButtonItemSaveAll.PerformClick()
+            End Sub)
+        Assert.StartsWith("{\rtf1", File.ReadAllText(path))
+        Assert.DoesNotContain("\\rtf1", File.ReadAllText(path))
+    End Sub
+
+    <Fact>
     Public Sub SaveAsksForAFileAndWritesTitledDocumentsBack()
         Dim path As String = IO.Path.Combine(NewFolder(), "a.rtf")
         Run(Sub()
@@ -417,6 +433,14 @@ Public Class SmallEditRibbonTests
                 Main.StartButtonButtomItemOption.PerformClick()
             End Sub)
         Assert.Equal("NoException", Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", Nothing))
+        Restart()
+        Run(Sub()
+                WhenShown(Of SmallEdit_Ribbon.frmOptions)(Sub(options)
+                                                              Assert.Empty(options.lstFileOpenStyleException.Items)
+                                                              options.btnCancel.PerformClick()
+                                                          End Sub)
+                Main.StartButtonButtomItemOption.PerformClick()
+            End Sub)
     End Sub
 
     <Fact>

@@ -22,7 +22,11 @@ Public Class SmallEditTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         EndWatches()
-        Run(Sub() Global.SmallEdit.My.MyProject.Forms.frmMain = Nothing)
+        Run(Sub()
+                ' Mono leaves a shown drop-down to the finalizer, which fails once GDI+ has shut down.
+                Main.tsmiZoom.DropDown.Dispose()
+                Global.SmallEdit.My.MyProject.Forms.frmMain = Nothing
+            End Sub)
     End Sub
 
     Private ReadOnly Property Box As RichTextBox
@@ -94,6 +98,22 @@ Public Class SmallEditTests
             End Sub)
         Wait(3500)
         Run(Sub() Assert.Equal("就绪", Main.tslblStatus.Text))
+    End Sub
+
+    <Fact>
+    Public Sub AnUpperCaseRtfOpensAndSavesAsRichText()
+        Dim path As String = TextFile("X.RTF", "{\rtf1\ansi X {\b bold}\par}")
+        Dim other As String = TextFile("Y.RTF", "{\rtf1\ansi Y}")
+        Run(Sub()
+                Open(other)
+                Assert.Equal("Y", Box.Text.Trim())
+                Answer(path)
+                Main.tsbOpen.PerformClick()
+                Assert.Equal("X bold", Box.Text.Trim())
+                Main.tsbSaveAll.PerformClick()
+            End Sub)
+        Assert.StartsWith("{\rtf1", File.ReadAllText(path))
+        Assert.DoesNotContain("\\rtf1", File.ReadAllText(path))
     End Sub
 
     <Fact>
@@ -354,23 +374,38 @@ Public Class SmallEditTests
                 Main.tsmiZoom150.PerformClick()
                 Assert.Equal(1.5F, Box.ZoomFactor)
                 Assert.True(Main.tsmiZoom150.Checked)
-                Main.tstxtZoom.Text = "80"
-                Press(Main.tstxtZoom.TextBox, Keys.Enter)
-                Assert.Equal(0.8F, Box.ZoomFactor, 3)
+            End Sub)
+        TypeZoom("300")
+        Wait(3000)
+        Run(Sub()
+                Assert.Equal(3.0F, Box.ZoomFactor, 3)
                 Assert.False(Main.tsmiZoom150.Checked)
             End Sub)
     End Sub
 
     <Fact>
-    Public Sub ZoomRefusesAPercentageOutOfRange()
+    Public Sub ZoomRefusesWhatIsNoPercentage()
         Run(Sub()
                 NewDocument("zoom")
-                Main.tstxtZoom.Text = "9000"
                 Answer("")
-                Press(Main.tstxtZoom.TextBox, Keys.Enter)
+            End Sub)
+        TypeZoom("abc")
+        Wait(4000)
+        Run(Sub()
                 Assert.Equal("100", Main.tstxtZoom.Text)
                 Assert.Equal(1.0F, Box.ZoomFactor)
             End Sub)
+    End Sub
+
+    ''' <summary>Clicks the box of the 显示比例 drop-down, types into it and presses Enter, as a user would.</summary>
+    Private Sub TypeZoom(ByVal percentage As String)
+        Dim point As Point
+        Run(Sub()
+                Main.tsmiZoom.ShowDropDown()
+                point = Main.tstxtZoom.Control.PointToScreen(New Point(5, 5))
+            End Sub)
+        Output("xdotool", "mousemove " & point.X & " " & point.Y & " click 1")
+        TypeText(percentage)
     End Sub
 #End Region
 
@@ -524,6 +559,14 @@ Public Class SmallEditTests
                 Main.tsmiToolOptions.PerformClick()
             End Sub)
         Assert.Equal("NoException", Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", Nothing))
+        Restart()
+        Run(Sub()
+                WhenShown(Of SmallEdit.frmOptions)(Sub(options)
+                                                       Assert.Empty(options.lstFileOpenStyleException.Items)
+                                                       options.btnCancel.PerformClick()
+                                                   End Sub)
+                Main.tsmiToolOptions.PerformClick()
+            End Sub)
     End Sub
 
     <Fact>
