@@ -187,6 +187,10 @@ Partial Public Class frmMain
         frmOptions.ShowDialog()
     End Sub
 
+    Private Sub StartButtonButtomItemAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartButtonButtomItemAbout.Click
+        frmAbout.ShowDialog()
+    End Sub
+
     Private Sub StartButtonButtomItemExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartButtonButtomItemExit.Click
         Me.Close()
     End Sub

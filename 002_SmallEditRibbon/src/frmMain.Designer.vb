@@ -90,6 +90,7 @@ Partial Class frmMain
         Me.StartButtonRecentDoc = New DevComponents.DotNetBar.LabelItem()
         Me.ItemContainerStartButtonButtom = New DevComponents.DotNetBar.ItemContainer()
         Me.StartButtonButtomItemOption = New DevComponents.DotNetBar.ButtonItem()
+        Me.StartButtonButtomItemAbout = New DevComponents.DotNetBar.ButtonItem()
         Me.StartButtonButtomItemExit = New DevComponents.DotNetBar.ButtonItem()
         Me.TopButtonNew = New DevComponents.DotNetBar.ButtonItem()
         Me.TopButtonOpen = New DevComponents.DotNetBar.ButtonItem()
@@ -144,7 +145,7 @@ Partial Class frmMain
         '
         Me.ItemContainerClipardBord.LayoutOrientation = DevComponents.DotNetBar.eOrientation.Vertical
         Me.ItemContainerClipardBord.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonCut, Me.ButtonCopy})
-        Me.RibbonBarClipardBord.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ButtonPaste, Me.ItemContainerClipardBord})
+        Me.RibbonBarClipardBord.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ButtonPaste, Me.ItemContainerClipardBord, Me.ButtonFind})
         Me.RibbonBarClipardBord.Name = "RibbonBarClipardBord"
         Me.RibbonBarClipardBord.Text = "剪贴板"
         Me.ButtonPaste.Text = "粘贴"
@@ -199,7 +200,7 @@ Partial Class frmMain
         '
         Me.ButtonInsertImage.Text = "插入图片"
         Me.ButtonFind.Text = "查找"
-        Me.RibbonBarInsert.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonInsertImage, Me.ButtonFind})
+        Me.RibbonBarInsert.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonInsertImage})
         Me.RibbonBarInsert.Name = "RibbonBarInsert"
         Me.RibbonBarInsert.Text = "插入"
         '
@@ -254,8 +255,9 @@ Partial Class frmMain
         Me.GalleryContainerStartButtonRight.SubItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StartButtonRecentDoc})
         Me.ItemContainerStartButtonMain.SubItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ItemContainerStartButtonLeft, Me.GalleryContainerStartButtonRight})
         Me.StartButtonButtomItemOption.Text = "选项"
+        Me.StartButtonButtomItemAbout.Text = "关于"
         Me.StartButtonButtomItemExit.Text = "退出"
-        Me.ItemContainerStartButtonButtom.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.StartButtonButtomItemOption, Me.StartButtonButtomItemExit})
+        Me.ItemContainerStartButtonButtom.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.StartButtonButtomItemOption, Me.StartButtonButtomItemAbout, Me.StartButtonButtomItemExit})
         Me.ItemContainerStartButton.LayoutOrientation = DevComponents.DotNetBar.eOrientation.Vertical
         Me.ItemContainerStartButton.SubItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ItemContainerStartButtonMain, Me.ItemContainerStartButtonButtom})
         Me.StartButton.SubItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ItemContainerStartButton})
@@ -372,6 +374,7 @@ Partial Class frmMain
     Friend WithEvents LabelUserName As DevComponents.DotNetBar.LabelItem
     Friend WithEvents LabelTimeAndDate As DevComponents.DotNetBar.LabelItem
     Friend WithEvents StartButtonItemPageSetting As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents StartButtonButtomItemAbout As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents tvwFile As System.Windows.Forms.TreeView
     Friend WithEvents imgFileXP As System.Windows.Forms.ImageList
     Friend WithEvents imgFileClassic As System.Windows.Forms.ImageList

@@ -247,8 +247,10 @@ Public Class SmallEditRibbonTests
 
     <Fact>
     Public Sub FindSelectsTheMatchOrSaysThereIsNone()
+        Dim path As String = TextFile("find.txt", "find me")
         Run(Sub()
-                NewDocument("find me")
+                Open(path)
+                Assert.True(Main.ButtonFind.Enabled)
                 Answer("me")
                 Main.ButtonFind.PerformClick()
                 Assert.Equal("me", Box.SelectedText)
@@ -455,7 +457,7 @@ Public Class SmallEditRibbonTests
                                                             Raise(about.llbWebSite, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(about.llbWebSite.Links(0)))
                                                             about.btnOK.PerformClick()
                                                         End Sub)
-                SmallEdit_Ribbon.My.MyProject.Forms.frmAbout.ShowDialog()
+                Main.StartButtonButtomItemAbout.PerformClick()
             End Sub)
         Wait(1000)
         Assert.Equal("iexplore.exe " & address, StandInLog().Substring(before).Trim())
@@ -476,8 +478,9 @@ Public Class SmallEditRibbonTests
     End Sub
 
     <Fact>
-    Public Sub FileViewOpensAndRenamesFiles()
+    Public Sub FileViewOpensAndRenamesFilesAndFolders()
         Dim path As String = TextFile("tree.txt", "from the tree")
+        Dim folder As String = IO.Path.GetDirectoryName(path)
         Dim point As Point
         Run(Sub()
                 point = NodePoint(Main.tvwFile, path)
@@ -490,7 +493,13 @@ Public Class SmallEditRibbonTests
                 TypeText("renamed.txt")
             End Sub)
         Wait(3000)
-        Assert.True(File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(path), "renamed.txt")))
+        Assert.True(File.Exists(IO.Path.Combine(folder, "renamed.txt")))
+        Run(Sub()
+                ExpandTo(Main.tvwFile, folder).BeginEdit()
+                TypeText(IO.Path.GetFileName(folder) & "-renamed")
+            End Sub)
+        Wait(3000)
+        Assert.True(File.Exists(IO.Path.Combine(folder & "-renamed", "renamed.txt")))
     End Sub
 
     <Fact>
