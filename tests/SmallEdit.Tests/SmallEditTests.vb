@@ -23,8 +23,10 @@ Public Class SmallEditTests
     Public Sub Dispose() Implements IDisposable.Dispose
         EndWatches()
         Run(Sub()
-                ' Mono leaves a shown drop-down to the finalizer, which fails once GDI+ has shut down.
+                ' Mono leaves the drop-down and its text box to the finalizer, whose layout on its own
+                ' thread can run into GDI+ while the forms draw, or after GDI+ has shut down.
                 Main.tsmiZoom.DropDown.Dispose()
+                Main.tstxtZoom.Control.Dispose()
                 Global.SmallEdit.My.MyProject.Forms.frmMain = Nothing
             End Sub)
     End Sub
