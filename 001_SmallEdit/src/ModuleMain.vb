@@ -800,10 +800,10 @@ Module ModuleMain
         ' Untitled documents have no file on disk, so deletion is refused with a message.
         If Not FullPath.StartsWith("未命名文件") Then
             Try
-                ' The option is read from HKEY_LOCAL_MACHINE. A missing value yields Nothing and
+                ' The option is read from HKEY_CURRENT_USER. A missing value yields Nothing and
                 ' is treated like RecycleBin. Any other stored text matches no case, so nothing is
                 ' deleted and the window stays open.
-                Select Case My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "DelectFileTo", Nothing)
+                Select Case My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "DelectFileTo", Nothing)
                     Case DelectFileRecycleBin
                         ' AllDialogs shows the shell's confirmation and progress dialogs. If the
                         ' user cancels, DeleteFile throws OperationCanceledException, the empty

@@ -18,7 +18,7 @@ Public Class frmDoc
     End Sub
 
     Private Sub frmDoc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        rtxMain.WordWrap = If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "WordWrap", Nothing), True)
+        rtxMain.WordWrap = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "WordWrap", Nothing), True)
     End Sub
 
     Private Sub rtxMain_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rtxMain.TextChanged

@@ -7,10 +7,10 @@ Partial Class frmMain
     ''' 按选项列出驱动器：卷标、提示和图标样式在启动时生效。节点的 Tag 是它的完整路径。
     ''' </summary>
     Private Sub LoadFileView()
-        IsShowVolumeLabel = If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileVolumeLabel", Nothing), False)
-        tvwFile.ShowNodeToolTips = If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileToopTips", Nothing), tvwFile.ShowNodeToolTips)
-        If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileIconStyle", Nothing) = FileIconStyleClassic Then tvwFile.ImageList = imgFileClassic
-        OpenFileStyle = If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyle", Nothing), FileOpenStyleIntegration)
+        IsShowVolumeLabel = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileVolumeLabel", Nothing), False)
+        tvwFile.ShowNodeToolTips = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileToopTips", Nothing), tvwFile.ShowNodeToolTips)
+        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileIconStyle", Nothing) = FileIconStyleClassic Then tvwFile.ImageList = imgFileClassic
+        OpenFileStyle = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyle", Nothing), FileOpenStyleIntegration)
         For Each drive As DriveInfo In DriveInfo.GetDrives()
             ' 图标: 0 硬盘, 1 光驱, 2 可移动磁盘, 3 网络驱动器。
             Dim icon As Integer = Math.Max(0, Array.IndexOf(New DriveType() {DriveType.Fixed, DriveType.CDRom, DriveType.Removable, DriveType.Network}, drive.DriveType))
@@ -59,7 +59,7 @@ Partial Class frmMain
     Private Sub tvwFile_NodeMouseDoubleClick(ByVal sender As Object, ByVal e As TreeNodeMouseClickEventArgs) Handles tvwFile.NodeMouseDoubleClick
         Dim path As String = e.Node.Tag
         If Not File.Exists(path) Then Exit Sub
-        Dim exceptions As String() = CStr(If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", Nothing), "")).ToLower.Split("|")
+        Dim exceptions As String() = CStr(If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", Nothing), "")).ToLower.Split("|")
         Dim listed As Boolean = Array.IndexOf(exceptions, IO.Path.GetExtension(path).ToLower) >= 0
         If OpenFileStyle = FileOpenStyleIntegration Or (OpenFileStyle = FileOpenStyleExternalExceptionUseIntegeration And listed) Or (OpenFileStyle = FileOpenStyleExternalExceptionUseExternal And Not listed) Then
             OpenFile(path)

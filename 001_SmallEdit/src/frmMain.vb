@@ -85,8 +85,8 @@ Partial Public Class frmMain
         Next
         LoadFileView()
         tslblUserName.Text = My.Computer.Name & "\" & Environment.UserName
-        Me.TopMost = If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", Nothing), False)
-        If If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", Nothing), False) Then NewDoc()
+        Me.TopMost = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "TopMostForm", Nothing), False)
+        If If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "NewFileWhenStart", Nothing), False) Then NewDoc()
         ToolBarButtonAndMenuItemEnabled(Me.ActiveMdiChild IsNot Nothing)
         tmrMain.Enabled = True
     End Sub

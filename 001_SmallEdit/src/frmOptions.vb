@@ -2,7 +2,7 @@ Public Class frmOptions
 
     ''' <summary>
     ''' Applies the choices to the running windows, then writes every setting under
-    ''' HKLM\Software\SmallEdit\Options before closing.
+    ''' HKCU\Software\SmallEdit\Options before closing.
     ''' </summary>
     Private Sub btnAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAccept.Click
         If rdoSmallImageSize.Checked Then
@@ -21,43 +21,43 @@ Public Class frmOptions
         frmMain.Opacity = (trbOpacity.Value / 100)
 
         If rdoStyleOffice2003.Checked Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "Style", "Office2003", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "Style", "Office2003", Microsoft.Win32.RegistryValueKind.String)
         ElseIf rdoStyleRibbon.Checked Then
             ' Only the Ribbon choice warns, because the style is read at the next start.
             MessageBox.Show("更改样式将在下一次启动时生效。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "Style", "Ribbon", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "Style", "Ribbon", Microsoft.Win32.RegistryValueKind.String)
         End If
 
         If rdoDelectFileRecycleBin.Checked Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "DelectFileTo", "RecycleBin", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "DelectFileTo", "RecycleBin", Microsoft.Win32.RegistryValueKind.String)
         ElseIf rdoDelectFilePermanently.Checked Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "DelectFileTo", "Permanently", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "DelectFileTo", "Permanently", Microsoft.Win32.RegistryValueKind.String)
         End If
 
         If rdoFileIconStyleXP.Checked Then
             ' The icon style takes effect immediately on the tree and is also stored.
             frmMain.tvwFile.ImageList = frmMain.imgFileXP
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileIconStyle", "XP", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileIconStyle", "XP", Microsoft.Win32.RegistryValueKind.String)
         ElseIf rdoFileIconStyleClassic.Checked Then
             frmMain.tvwFile.ImageList = frmMain.imgFileClassic
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileIconStyle", "Classic", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileIconStyle", "Classic", Microsoft.Win32.RegistryValueKind.String)
         End If
 
         If rdoFileIntegration.Checked Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyle", "Integration", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyle", "Integration", Microsoft.Win32.RegistryValueKind.String)
         ElseIf rdoFileExternalRtfUseIntegeration.Checked Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyle", "ExternalExceptionUseIntegeration", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyle", "ExternalExceptionUseIntegeration", Microsoft.Win32.RegistryValueKind.String)
         ElseIf rdoFileExternalRtfUseExternal.Checked Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyle", "ExternalExceptionUseExternal", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyle", "ExternalExceptionUseExternal", Microsoft.Win32.RegistryValueKind.String)
         End If
 
         ' Booleans are saved as the strings "True"/"False" (ToString: Mono's registry takes only
         ' a string for a String value); Load converts them back.
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileVolumeLabel", chkFileVolumeLabel.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileToopTips", chkFileToopTips.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", chkNewFileWhenStart.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", chkTopMostForm.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "WordWrap", chkWordWrap.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileVolumeLabel", chkFileVolumeLabel.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileToopTips", chkFileToopTips.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "NewFileWhenStart", chkNewFileWhenStart.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "TopMostForm", chkTopMostForm.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "WordWrap", chkWordWrap.Checked.ToString, Microsoft.Win32.RegistryValueKind.String)
         Me.Close()
     End Sub
 
@@ -80,16 +80,16 @@ Public Class frmOptions
     ''' </summary>
     Private Sub frmOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' GetValue returns Nothing when the value is absent, and Nothing converts to False here.
-        Dim EditStyle As Boolean = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", Nothing)
-        Dim WordWrap As Boolean = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "WordWrap", Nothing)
-        Dim Style As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "Style", Nothing)
-        Dim NewFileWhenStart As Boolean = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", Nothing)
-        Dim DelectFileTo As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "DelectFileTo", Nothing)
-        Dim FileToopTips As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileToopTips", Nothing)
-        Dim FileIconStyle As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileIconStyle", Nothing)
-        Dim FileVolumeLabel As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileVolumeLabel", Nothing)
-        Dim FileOpenStyle As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyle", Nothing)
-        Dim FileOpenStyleException As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", Nothing)
+        Dim EditStyle As Boolean = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "TopMostForm", Nothing)
+        Dim WordWrap As Boolean = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "WordWrap", Nothing)
+        Dim Style As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "Style", Nothing)
+        Dim NewFileWhenStart As Boolean = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "NewFileWhenStart", Nothing)
+        Dim DelectFileTo As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "DelectFileTo", Nothing)
+        Dim FileToopTips As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileToopTips", Nothing)
+        Dim FileIconStyle As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileIconStyle", Nothing)
+        Dim FileVolumeLabel As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileVolumeLabel", Nothing)
+        Dim FileOpenStyle As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyle", Nothing)
+        Dim FileOpenStyleException As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", Nothing)
         If EditStyle = True Or WordWrap = True Or NewFileWhenStart = True Or DelectFileTo <> Nothing Or FileToopTips <> Nothing Or FileIconStyle <> Nothing Or FileVolumeLabel <> Nothing Or FileOpenStyle <> Nothing Or FileOpenStyleException <> Nothing Then
             Dim file_open_style_exception_split As String() = If(FileOpenStyleException, "").Split("|")
             chkTopMostForm.Checked = EditStyle
@@ -187,7 +187,7 @@ Public Class frmOptions
             str_set = str_set & "|||"
 
             txtFileOpenStyleException.Text = ""
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", str_set.Remove(str_set.IndexOf("|||")), Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", str_set.Remove(str_set.IndexOf("|||")), Microsoft.Win32.RegistryValueKind.String)
         Else
             MessageBox.Show("文件格式语法错误,请重新输入。", "错误", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             txtFileOpenStyleException.Text = ""
@@ -221,9 +221,9 @@ Public Class frmOptions
                 str_int = str_int + 1
             Next
             str_set = str_set & "|"
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", str_set.Remove(str_set.IndexOf("|||")), Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", str_set.Remove(str_set.IndexOf("|||")), Microsoft.Win32.RegistryValueKind.String)
         Else
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", "NoException", Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", "NoException", Microsoft.Win32.RegistryValueKind.String)
         End If
 
     End Sub

@@ -795,7 +795,7 @@ Module ModuleMain
                 ' GetValue gives Nothing when the key or value is missing, and that case goes to
                 ' the recycle bin. Any other stored text matches no branch, so nothing is deleted
                 ' and the window stays open.
-                Dim Value As Object = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "DelectFileTo", Nothing)
+                Dim Value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "DelectFileTo", Nothing)
                 If Value = ModuleMain.DelectFileRecycleBin Then
                     ' AllDialogs shows the system confirmation; cancelling it throws, which the
                     ' empty Catch drops, so the window closes only after a deletion that went

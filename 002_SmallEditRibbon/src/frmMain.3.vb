@@ -126,8 +126,8 @@ Partial Public Class frmMain
         Next
         LoadFileView()
         LabelUserName.Text = My.Computer.Name & "\" & Environment.UserName
-        Me.TopMost = If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", Nothing), False)
-        If If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", Nothing), False) Then NewDoc()
+        Me.TopMost = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "TopMostForm", Nothing), False)
+        If If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "NewFileWhenStart", Nothing), False) Then NewDoc()
         ToolBarButtonAndMenuItemEnabled(Me.ActiveMdiChild IsNot Nothing)
     End Sub
 

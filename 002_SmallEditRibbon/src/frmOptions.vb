@@ -1,7 +1,7 @@
 Imports Microsoft.Win32
 
 ''' <summary>
-''' Reads saved settings from HKEY_LOCAL_MACHINE\Software\SmallEdit\Options on load and writes them
+''' Reads saved settings from HKEY_CURRENT_USER\Software\SmallEdit\Options on load and writes them
 ''' back on OK, applying some of them to the main form right away.
 ''' </summary>
 Public Class frmOptions
@@ -30,44 +30,44 @@ Public Class frmOptions
             ' Only the Office 2003 choice warns that the change waits for the next start; Ribbon
             ' is stored without a message.
             MessageBox.Show("更改样式将在下一次启动时生效。", "警告", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "Style", "Office2003", RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "Style", "Office2003", RegistryValueKind.String)
         ElseIf rdoStyleRibbon.Checked = True Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "Style", "Ribbon", RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "Style", "Ribbon", RegistryValueKind.String)
         End If
 
         '文件删除方式
         If rdoDelectFileRecycleBin.Checked = True Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "DelectFileTo", "RecycleBin", RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "DelectFileTo", "RecycleBin", RegistryValueKind.String)
         ElseIf rdoDelectFilePermanently.Checked = True Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "DelectFileTo", "Permanently", RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "DelectFileTo", "Permanently", RegistryValueKind.String)
         End If
 
         '文件图标样式
         If rdoFileIconStyleXP.Checked = True Then
             ' The icon style is applied to the file tree at once, not only at the next start.
             frmMain.tvwFile.ImageList = frmMain.imgFileXP
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileIconStyle", "XP", RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileIconStyle", "XP", RegistryValueKind.String)
         ElseIf rdoFileIconStyleClassic.Checked = True Then
             frmMain.tvwFile.ImageList = frmMain.imgFileClassic
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileIconStyle", "Classic", RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileIconStyle", "Classic", RegistryValueKind.String)
         End If
 
         '文件打开方式(注意外部文本)
         If rdoFileIntegration.Checked = True Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyle", "Integration", RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyle", "Integration", RegistryValueKind.String)
         ElseIf rdoFileExternalRtfUseIntegeration.Checked = True Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyle", "ExternalExceptionUseIntegeration", RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyle", "ExternalExceptionUseIntegeration", RegistryValueKind.String)
         ElseIf rdoFileExternalRtfUseExternal.Checked = True Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyle", "ExternalExceptionUseExternal", RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyle", "ExternalExceptionUseExternal", RegistryValueKind.String)
         End If
 
         ' These Booleans are stored as the strings "True" and "False" (ToString: Mono's registry
         ' takes only a string for a String value); Load converts them back when assigning to Checked.
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileVolumeLabel", chkFileVolumeLabel.Checked.ToString, RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileToopTips", chkFileToopTips.Checked.ToString, RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", chkNewFileWhenStart.Checked.ToString, RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", chkTopMostForm.Checked.ToString, RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "WordWrap", chkWordWrap.Checked.ToString, RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileVolumeLabel", chkFileVolumeLabel.Checked.ToString, RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileToopTips", chkFileToopTips.Checked.ToString, RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "NewFileWhenStart", chkNewFileWhenStart.Checked.ToString, RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "TopMostForm", chkTopMostForm.Checked.ToString, RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "WordWrap", chkWordWrap.Checked.ToString, RegistryValueKind.String)
 
         Me.Close()
     End Sub
@@ -96,18 +96,18 @@ Public Class frmOptions
         Dim varTopMostForm, varWordWrap, varNewFileWhenStart As Boolean
         Dim varStyle As String
 
-        varTopMostForm = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", Nothing)
-        varWordWrap = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "WordWrap", Nothing)
-        varStyle = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "Style", Nothing)
-        varNewFileWhenStart = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "NewFileWhenStart", Nothing)
-        varDelectFileTo = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "DelectFileTo", Nothing)
-        varFileToopTips = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileToopTips", Nothing)
-        varFileIconStyle = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileIconStyle", Nothing)
-        varFileVolumeLabel = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileVolumeLabel", Nothing)
-        varFileOpenStyle = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyle", Nothing)
-        varFileOpenStyleException = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", Nothing)
-        varFileShowHiddenFile = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileShowHiddenFile", Nothing)
-        varFileShowSystemFile = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileShowSystemFile", Nothing)
+        varTopMostForm = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "TopMostForm", Nothing)
+        varWordWrap = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "WordWrap", Nothing)
+        varStyle = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "Style", Nothing)
+        varNewFileWhenStart = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "NewFileWhenStart", Nothing)
+        varDelectFileTo = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "DelectFileTo", Nothing)
+        varFileToopTips = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileToopTips", Nothing)
+        varFileIconStyle = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileIconStyle", Nothing)
+        varFileVolumeLabel = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileVolumeLabel", Nothing)
+        varFileOpenStyle = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyle", Nothing)
+        varFileOpenStyleException = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", Nothing)
+        varFileShowHiddenFile = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileShowHiddenFile", Nothing)
+        varFileShowSystemFile = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileShowSystemFile", Nothing)
 
         ' Any stored value takes this branch; otherwise the boxes mirror the main form's live
         ' state. Style is not part of this test. A missing value reads as Nothing, which becomes
@@ -228,7 +228,7 @@ Public Class frmOptions
             ' stored as ".rtf||.doc".
             varOpenStyleExceptionAdd &= "|||"
             txtFileOpenStyleException.Text = ""
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", varOpenStyleExceptionAdd.Remove(varOpenStyleExceptionAdd.IndexOf("|||")), RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", varOpenStyleExceptionAdd.Remove(varOpenStyleExceptionAdd.IndexOf("|||")), RegistryValueKind.String)
         Else
             MessageBox.Show("文件格式语法错误,请重新输入。", "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtFileOpenStyleException.Text = ""
@@ -262,9 +262,9 @@ Public Class frmOptions
                 X = X + 1
             Next
             varOpenStyleExceptionDel &= "|"
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", varOpenStyleExceptionDel.Remove(varOpenStyleExceptionDel.IndexOf("|||")), RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", varOpenStyleExceptionDel.Remove(varOpenStyleExceptionDel.IndexOf("|||")), RegistryValueKind.String)
         Else
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", "NoException", RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", "NoException", RegistryValueKind.String)
         End If
     End Sub
 

@@ -518,8 +518,9 @@ Public Class SmallEditTests
                 Assert.Equal(0.8, Main.Opacity, 2)
                 Assert.Same(Main.imgFileClassic, Main.tvwFile.ImageList)
             End Sub)
-        Assert.Equal("True", Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "TopMostForm", Nothing))
-        Assert.Equal("Classic", Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileIconStyle", Nothing))
+        ' Stored for the user, who may not write the machine's settings.
+        Assert.Equal("True", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "TopMostForm", Nothing))
+        Assert.Equal("Classic", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileIconStyle", Nothing))
     End Sub
 
     <Fact>
@@ -553,14 +554,14 @@ Public Class SmallEditTests
                                                        Answer("")
                                                        options.btnFileOpenStyleAddException.PerformClick()
                                                        Assert.Equal({".rtf"}, options.lstFileOpenStyleException.Items.Cast(Of String))
-                                                       Assert.Equal("|.rtf", Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", Nothing))
+                                                       Assert.Equal("|.rtf", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", Nothing))
                                                        options.lstFileOpenStyleException.SelectedIndex = 0
                                                        options.btnFileOpenStyleDeleteException.PerformClick()
                                                        options.btnCancel.PerformClick()
                                                    End Sub)
                 Main.tsmiToolOptions.PerformClick()
             End Sub)
-        Assert.Equal("NoException", Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", "FileOpenStyleException", Nothing))
+        Assert.Equal("NoException", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", Nothing))
         Restart()
         Run(Sub()
                 WhenShown(Of SmallEdit.frmOptions)(Sub(options)

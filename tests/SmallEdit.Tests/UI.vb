@@ -164,11 +164,11 @@ Friend Module UI
 
     ''' <summary>Forgets the stored options, so a test starts from a machine that has none.</summary>
     Public Sub ClearOptions()
-        Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("Software\SmallEdit\Options", False)
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\SmallEdit\Options", False)
     End Sub
 
     Public Sub SetOption(ByVal name As String, ByVal value As String)
-        Microsoft.Win32.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\SmallEdit\Options", name, value)
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", name, value)
     End Sub
 
     ''' <summary>Double-clicks a point of the screen as a user would.</summary>
