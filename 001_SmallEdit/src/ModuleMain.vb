@@ -11,10 +11,10 @@ Module ModuleMain
     Public ToolBarImageSize As String
 #Region "聚焦键 "
 
-    Public Declare Sub keybd_event Lib "user32 " (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
+    Public Declare Sub keybd_event Lib "user32 " (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As IntPtr)
 
 
-    Public Declare Function GetKeyState Lib "user32 " (ByVal nVirtKey As Long) As Short
+    Public Declare Function GetKeyState Lib "user32 " (ByVal nVirtKey As Integer) As Short
     Public CaspLockKeyStatus As Boolean
     Public NumLockKeyStatus As Boolean
     Public InsertKeyStatus As Boolean

@@ -10,8 +10,8 @@ Module ModuleMain
     Public NumLockKeyStatus As Boolean
     Public InsertKeyStatus As Boolean
 
-    Public Declare Sub keybd_event Lib "user32 " (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
-    Public Declare Function GetKeyState Lib "user32 " (ByVal nVirtKey As Long) As Short
+    Public Declare Sub keybd_event Lib "user32 " (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As IntPtr)
+    Public Declare Function GetKeyState Lib "user32 " (ByVal nVirtKey As Integer) As Short
 
     Public Const KEYSTATUS_KEYUP = 0
     Public Const KEYSTATUS_KEYDOWN = 1

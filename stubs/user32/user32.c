@@ -8,6 +8,7 @@
  * keybd_event presses or releases the key through the XTest extension; dwFlags as the callers
  * name them: KEYSTATUS_KEYDOWN (1) presses the key, KEYSTATUS_KEYUP (0) releases it.
  */
+#include <stdint.h>
 #include <X11/Xlib.h>
 #include <X11/XKBlib.h>
 #include <X11/keysym.h>
@@ -36,7 +37,7 @@ static int indicator_on(const char *name)
     return on ? 1 : 0;
 }
 
-short GetKeyState(long long nVirtKey)
+short GetKeyState(int nVirtKey)
 {
     switch (nVirtKey) {
     case VK_CAPITAL: return indicator_on("Caps Lock");
@@ -46,7 +47,7 @@ short GetKeyState(long long nVirtKey)
     return 0;
 }
 
-void keybd_event(unsigned char bVk, unsigned char bScan, long long dwFlags, long long dwExtraInfo)
+void keybd_event(unsigned char bVk, unsigned char bScan, unsigned int dwFlags, uintptr_t dwExtraInfo)
 {
     KeySym keysym = bVk == VK_CAPITAL ? XK_Caps_Lock : bVk == VK_NUMLOCK ? XK_Num_Lock : bVk == VK_INSERT ? XK_Insert : NoSymbol;
     Display *dpy = get_display();
