@@ -209,7 +209,8 @@ Module ModuleMain
                     ActiveMdiChildForm.Text = GetActiveFilePath()
                 End If
             End If
-            frmDoc.CurrentFileChangedOrSaved(frmDoc.FileState.FileSaved)
+            ' A cancelled dialog leaves the document untitled and still marked as changed.
+            If Not ActiveMdiChildForm.Text.StartsWith("未命名文件") Then frmDoc.CurrentFileChangedOrSaved(frmDoc.FileState.FileSaved)
             .FileName = ""
         End With
     End Sub

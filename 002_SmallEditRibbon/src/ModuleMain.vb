@@ -224,7 +224,8 @@ Module ModuleMain
 
             End If
         End If
-        frmDoc.CurrentFileChangedOrSaved(frmDoc.FileState.FileSaved)
+        ' A cancelled dialog leaves the document untitled and still marked as changed.
+        If Not ActiveMdiChildForm.Text.StartsWith("未命名文件") Then frmDoc.CurrentFileChangedOrSaved(frmDoc.FileState.FileSaved)
         Dialog.FileName = ""
 
         Dialog = Nothing

@@ -116,10 +116,13 @@ Public Class SmallEditRibbonTests
     End Sub
 
     <Fact>
-    Public Sub SaveAsksForAFileAndWritesTitledDocumentsBack()
+    Public Sub SaveAsksForAFileUnlessCancelledAndWritesTitledDocumentsBack()
         Dim path As String = IO.Path.Combine(NewFolder(), "a.rtf")
         Run(Sub()
                 NewDocument("saved")
+                WhenDialog(Sub(dialog) dialog.Close())
+                Main.TopButtonSave.PerformClick()
+                Assert.EndsWith(" *", Main.ActiveMdiChild.Text)
                 Answer(path)
                 Main.TopButtonSave.PerformClick()
                 Assert.Equal(path, Main.ActiveMdiChild.Text)
@@ -234,14 +237,14 @@ Public Class SmallEditRibbonTests
     Public Sub CutCopyAndPasteReplaceTheSelection()
         Run(Sub()
                 NewDocument("hello world")
-                Box.Select(6, 5)
-                Main.ButtonCopy.PerformClick()
                 Box.Select(0, 5)
+                Main.ButtonCopy.PerformClick()
+                Box.Select(6, 5)
                 Main.ButtonPaste.PerformClick()
-                Assert.Equal("world world", Box.Text.TrimEnd())
+                Assert.Equal("hello hello", Box.Text.TrimEnd())
                 Box.Select(0, 6)
                 Main.ButtonCut.PerformClick()
-                Assert.Equal("world ", Clipboard.GetText())
+                Assert.Equal("hello ", Clipboard.GetText())
             End Sub)
     End Sub
 

@@ -132,17 +132,20 @@ Public Class SmallEditTests
     End Sub
 
     <Fact>
-    Public Sub SaveAsksForAFileAndClearsTheMark()
-        Dim path As String = IO.Path.Combine(NewFolder(), "a.txt")
+    Public Sub SaveAsksForAFileAndClearsTheMarkOnlyOnceSaved()
+        Dim path As String = IO.Path.Combine(NewFolder(), "a.rtf")
         Run(Sub()
                 NewDocument("saved text")
+                WhenDialog(Sub(dialog) dialog.Close())
+                Main.tsbSave.PerformClick()
                 Assert.EndsWith(" *", Main.ActiveMdiChild.Text)
                 Answer(path)
                 Main.tsbSave.PerformClick()
                 Assert.Equal(path, Main.ActiveMdiChild.Text)
                 Assert.Equal("已保存文件 " & path, Main.tslblStatus.Text)
             End Sub)
-        Assert.Equal("saved text", File.ReadAllText(path))
+        Assert.StartsWith("{\rtf1", File.ReadAllText(path))
+        Assert.Contains("saved text", File.ReadAllText(path))
     End Sub
 
     <Fact>
@@ -159,16 +162,17 @@ Public Class SmallEditTests
     End Sub
 
     <Fact>
-    Public Sub SaveAsWritesUnderTheNewName()
+    Public Sub SaveAsWritesUnderTheNewNameInItsFormat()
         Dim path As String = TextFile("a.txt", "first")
-        Dim other As String = IO.Path.Combine(IO.Path.GetDirectoryName(path), "b.txt")
+        Dim other As String = IO.Path.Combine(IO.Path.GetDirectoryName(path), "b.rtf")
         Run(Sub()
                 Open(path)
                 Answer(other)
                 Main.tsmiFileSaveAs.PerformClick()
                 Assert.Equal(other, Main.ActiveMdiChild.Text)
             End Sub)
-        Assert.Equal("first", File.ReadAllText(other))
+        Assert.StartsWith("{\rtf1", File.ReadAllText(other))
+        Assert.Contains("first", File.ReadAllText(other))
     End Sub
 
     <Fact>
@@ -294,16 +298,16 @@ Public Class SmallEditTests
     Public Sub CopyThenPasteReplacesTheSelection()
         Run(Sub()
                 NewDocument("hello world")
-                Box.Select(6, 5)
-                Main.tsbCopy.PerformButtonClick()
                 Box.Select(0, 5)
+                Main.tsbCopy.PerformButtonClick()
+                Box.Select(6, 5)
                 Main.tsbPaste.PerformClick()
                 ' Mono's paste ends the text with its own new line.
-                Assert.Equal("world world", Box.Text.TrimEnd())
+                Assert.Equal("hello hello", Box.Text.TrimEnd())
                 Box.Select(0, 6)
                 Main.tsmiEditCut.PerformClick()
-                Assert.Equal("world", Box.Text.TrimEnd())
-                Assert.Equal("world ", Clipboard.GetText())
+                Assert.Equal("hello", Box.Text.TrimEnd())
+                Assert.Equal("hello ", Clipboard.GetText())
             End Sub)
     End Sub
 
