@@ -397,10 +397,9 @@ Module ModuleMain
                 ActiveRichTextBox.SelectionLength = length
             End If
         Catch ex As Exception
-            ' This compares the Chinese message text of NullReferenceException, so it matches only
-            ' when the runtime reports messages in that language. Any other exception is swallowed
-            ' and the selection keeps its current formatting.
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            ' A NullReferenceException (a mixed selection) is handled one character at a time. Any
+            ' other exception is swallowed and the selection keeps its current formatting.
+            If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
                 Dim TempFont As Font = Nothing
@@ -442,7 +441,7 @@ Module ModuleMain
                 ActiveRichTextBox.SelectionLength = length
             End If
         Catch ex As Exception
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
                 Dim TempFont As Font = Nothing
@@ -484,7 +483,7 @@ Module ModuleMain
                 ActiveRichTextBox.SelectionLength = length
             End If
         Catch ex As Exception
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
                 Dim TempFont As Font = Nothing
@@ -526,7 +525,7 @@ Module ModuleMain
                 ActiveRichTextBox.SelectionLength = length
             End If
         Catch ex As Exception
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
                 Dim TempFont As Font = Nothing
@@ -572,7 +571,7 @@ Module ModuleMain
                 ActiveRichTextBox.SelectionLength = length
             End If
         Catch ex As Exception
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
                 Dim TempFont As Font = Nothing
@@ -619,7 +618,7 @@ Module ModuleMain
                 ActiveRichTextBox.SelectionLength = length
             End If
         Catch ex As Exception
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
                 Dim TempFont As Font = Nothing

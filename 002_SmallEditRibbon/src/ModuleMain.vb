@@ -396,10 +396,9 @@ Module ModuleMain
                 ActiveRichTextBox.SelectionLength = defaultSelectionLength
             End If
         Catch ex As Exception
-            ' The exception is matched by its message text only, so this branch runs only when the
-            ' runtime reports it in exactly this wording; any other exception is dropped and the
-            ' text stays as it was.
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            ' A NullReferenceException (a mixed selection) is handled one character at a time; any
+            ' other exception is dropped and the text stays as it was.
+            If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
                 Dim oldFont As Font = Nothing
@@ -447,7 +446,7 @@ Module ModuleMain
 
             End If
         Catch ex As Exception
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
                 Dim oldFont As Font = Nothing
@@ -488,7 +487,7 @@ Module ModuleMain
 
             End If
         Catch ex As Exception
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
                 Dim oldFont As Font = Nothing
@@ -528,7 +527,7 @@ Module ModuleMain
                 ActiveRichTextBox.SelectionLength = defaultSelectionLength
             End If
         Catch ex As Exception
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
                 Dim oldFont As Font = Nothing
@@ -576,7 +575,7 @@ Module ModuleMain
                 ActiveRichTextBox.SelectionLength = defaultSelectionLength
             End If
         Catch ex As Exception
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
                 Dim oldFont As Font = Nothing
@@ -621,7 +620,7 @@ Module ModuleMain
                 ActiveRichTextBox.SelectionLength = defaultSelectionLength
             End If
         Catch ex As Exception
-            If ex.Message = "未将对象引用设置到对象的实例。" Then
+            If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
                 Dim oldFont As Font = Nothing
