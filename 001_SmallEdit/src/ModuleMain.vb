@@ -790,6 +790,8 @@ Module ModuleMain
                 ActiveRichTextBox.Paste(dataformat)
             End If
             Clipboard.SetDataObject(oldDataObj, True)
+            ' Releases the picture file that FromFile holds open.
+            If img IsNot Nothing Then img.Dispose()
         End With
     End Sub
     'Description:向文档中插入图片。
@@ -806,9 +808,9 @@ Module ModuleMain
                 Select Case My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "DelectFileTo", Nothing)
                     Case DelectFileRecycleBin
                         ' AllDialogs shows the shell's confirmation and progress dialogs. If the
-                        ' user cancels, DeleteFile throws OperationCanceledException, the empty
-                        ' Catch absorbs it and the window stays open. The window closes only after
-                        ' the delete returns.
+                        ' user cancels, DeleteFile throws OperationCanceledException, its empty
+                        ' Catch absorbs it and the window stays open; other failures are shown.
+                        ' The window closes only after the delete returns.
                         FileIO.FileSystem.DeleteFile(FullPath, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
                         ActiveMdiChildForm.Close()
                     Case DelectFilePermanently
@@ -818,8 +820,9 @@ Module ModuleMain
                         FileIO.FileSystem.DeleteFile(FullPath, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
                         ActiveMdiChildForm.Close()
                 End Select
+            Catch ex As OperationCanceledException
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
             MessageBox.Show("必须先保存才能删除文件。", "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)

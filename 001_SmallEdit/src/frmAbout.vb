@@ -12,7 +12,7 @@ Public Class frmAbout
         Me.txtUpdateInformation.Text = File.ReadAllText(My.Application.Info.DirectoryPath & "\更新说明.txt", System.Text.Encoding.Default)
         Me.lblVersion.Text = "V" & My.Application.Info.Version.Major & "." & _
                                   My.Application.Info.Version.Minor & "." & _
-                                  My.Application.Info.Version.Revision
+                                  My.Application.Info.Version.Build
     End Sub
 
     Private Sub llbWebSite_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llbWebSite.LinkClicked

@@ -154,6 +154,8 @@ Public Class frmOptions
         End If
         ' Opacity 0.85 gives 85. The result must fall within the trackbar's range of 0 to 100.
         trbOpacity.Value = frmMain.Opacity * 100
+        ' The label follows the value set here as it follows the user's scrolling.
+        trbOpacity_Scroll(Nothing, Nothing)
     End Sub
 
     ''' <summary>

@@ -761,8 +761,8 @@ Module ModuleMain
         Dialog.RestoreDirectory = True
 
         If Dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' FromFile keeps the picture file open for as long as the Image lives. If the dialog
-            ' is cancelled, Image stays Nothing and the clipboard steps below still run.
+            ' FromFile keeps the picture file open until the Image is disposed at the end. If the
+            ' dialog is cancelled, Image stays Nothing and the clipboard steps below still run.
             Image = DirectCast(Drawing.Image.FromFile(Dialog.FileName), Bitmap)
         End If
 
@@ -780,6 +780,8 @@ Module ModuleMain
         ' Paste runs only if the box accepts bitmaps; otherwise nothing is inserted.
         If ActiveRichTextBox.CanPaste(Format) Then ActiveRichTextBox.Paste(Format)
         Clipboard.SetDataObject(oldData, True)
+        ' Releases the picture file that FromFile holds open.
+        If Image IsNot Nothing Then Image.Dispose()
 
         Dialog = Nothing
     End Sub
@@ -797,9 +799,9 @@ Module ModuleMain
                 ' and the window stays open.
                 Dim Value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "DelectFileTo", Nothing)
                 If Value = ModuleMain.DelectFileRecycleBin Then
-                    ' AllDialogs shows the system confirmation; cancelling it throws, which the
-                    ' empty Catch drops, so the window closes only after a deletion that went
-                    ' through.
+                    ' AllDialogs shows the system confirmation; cancelling it throws
+                    ' OperationCanceledException, which its empty Catch drops, so the window closes
+                    ' only after a deletion that went through. Other failures are shown.
                     FileIO.FileSystem.DeleteFile(Path, FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
                     ActiveMdiChildForm.Close()
                 ElseIf Value = ModuleMain.DelectFilePermanently Then
@@ -810,7 +812,9 @@ Module ModuleMain
                     ActiveMdiChildForm.Close()
                 End If
 
+            Catch ex As OperationCanceledException
             Catch ex As Exception
+                MessageBox.Show(ex.Message, "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         Else

@@ -7,7 +7,7 @@ Public Class frmAbout
         ' The notes file must sit beside the executable in the system ANSI code page; ReadAllText
         ' throws if it is missing.
         txtUpdateInformation.Text = File.ReadAllText(My.Application.Info.DirectoryPath + "\更新说明.txt", System.Text.Encoding.Default())
-        lblVersion.Text = "V" & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision
+        lblVersion.Text = "V" & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Build
     End Sub
 
     Private Sub llbWebSite_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llbWebSite.LinkClicked

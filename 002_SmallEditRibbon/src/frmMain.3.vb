@@ -10,11 +10,10 @@ Partial Public Class frmMain
     Private OpenFileStyle As String                                                 'Windows系统文件\文件夹打开方式
 
     Private Sub TextBoxZoom_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TextBoxZoom.KeyDown
-        ' This needs an active MDI child holding a control named rtxmain. It runs before the Try,
-        ' so a failure here is not caught.
-        ActiveRichTextBox = Me.ActiveMdiChild.Controls.Item("rtxmain")
         Try
             If e.KeyCode = Keys.Enter Then
+                ' With no active document this throws, and the Catch below resets the box to 100.
+                ActiveRichTextBox = Me.ActiveMdiChild.Controls.Item("rtxmain")
                 ' The implicit conversion throws on non-numeric or empty text, and the Catch below
                 ' then resets the box to 100.
                 Dim zoompercent As Single = TextBoxZoom.Text
@@ -109,6 +108,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ColorPickerFontColor_SelectedColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColorPickerFontColor.SelectedColorChanged
+        ' With no active document there is no selection to colour.
+        If Me.ActiveMdiChild Is Nothing Then Exit Sub
         ActiveRichTextBox = Me.ActiveMdiChild.Controls.Item("rtxmain")
         ' A default Color equals Color.Empty, so when no colour is picked the selection is left
         ' unchanged.

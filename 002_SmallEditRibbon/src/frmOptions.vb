@@ -192,6 +192,8 @@ Public Class frmOptions
 
         '透明度
         trbOpacity.Value = frmMain.Opacity * 100
+        ' The label follows the value set here as it follows the user's scrolling.
+        trbOpacity_Scroll(Nothing, Nothing)
 
     End Sub
 
