@@ -437,7 +437,7 @@ Public Class SmallEditRibbonTests
                                                           End Sub)
                 Main.StartButtonButtomItemOption.PerformClick()
             End Sub)
-        Assert.Equal("NoException", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", Nothing))
+        Assert.Equal("NoException", StoredOption("FileOpenStyleException"))
         Restart()
         Run(Sub()
                 WhenShown(Of SmallEdit_Ribbon.frmOptions)(Sub(options)

@@ -523,8 +523,8 @@ Public Class SmallEditTests
                 Assert.Same(Main.imgFileClassic, Main.tvwFile.ImageList)
             End Sub)
         ' Stored for the user, who may not write the machine's settings.
-        Assert.Equal("True", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "TopMostForm", Nothing))
-        Assert.Equal("Classic", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileIconStyle", Nothing))
+        Assert.Equal("True", StoredOption("TopMostForm"))
+        Assert.Equal("Classic", StoredOption("FileIconStyle"))
     End Sub
 
     <Fact>
@@ -558,14 +558,14 @@ Public Class SmallEditTests
                                                        Answer("")
                                                        options.btnFileOpenStyleAddException.PerformClick()
                                                        Assert.Equal({".rtf"}, options.lstFileOpenStyleException.Items.Cast(Of String))
-                                                       Assert.Equal("|.rtf", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", Nothing))
+                                                       Assert.Equal("|.rtf", StoredOption("FileOpenStyleException"))
                                                        options.lstFileOpenStyleException.SelectedIndex = 0
                                                        options.btnFileOpenStyleDeleteException.PerformClick()
                                                        options.btnCancel.PerformClick()
                                                    End Sub)
                 Main.tsmiToolOptions.PerformClick()
             End Sub)
-        Assert.Equal("NoException", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", Nothing))
+        Assert.Equal("NoException", StoredOption("FileOpenStyleException"))
         Restart()
         Run(Sub()
                 WhenShown(Of SmallEdit.frmOptions)(Sub(options)

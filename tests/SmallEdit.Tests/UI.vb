@@ -171,6 +171,10 @@ Friend Module UI
         Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", name, value)
     End Sub
 
+    Public Function StoredOption(ByVal name As String) As Object
+        Return Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", name, Nothing)
+    End Function
+
     ''' <summary>Double-clicks a point of the screen as a user would.</summary>
     Public Sub DoubleClick(ByVal point As Point)
         Process.Start("xdotool", "mousemove " & point.X & " " & point.Y & " click --repeat 2 --delay 100 1").WaitForExit()
