@@ -367,6 +367,124 @@ Partial Class frmMain
         Me.PerformLayout()
 
     End Sub
+    ''' <summary>
+    ''' Every field here is WithEvents, so a handler declared with Handles on one of them stays tied
+    ''' to whatever object the field holds. Assigning a new control moves the handler to it, and
+    ''' assigning Nothing detaches it. Friend access lets any code in the same assembly reach these
+    ''' controls directly, not only this form.
+    ''' </summary>
+    Friend WithEvents RibbonControlMain As DevComponents.DotNetBar.RibbonControl
+    Friend WithEvents RibbonPanel1 As DevComponents.DotNetBar.RibbonPanel
+    Friend WithEvents RibbonBarClipardBord As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents StartButton As DevComponents.DotNetBar.Office2007StartButton
+    Friend WithEvents ItemContainerStartButton As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ItemContainerStartButtonMain As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ItemContainerStartButtonLeft As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents StartButtonItemNew As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents StartButtonItemOpen As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents StartButtonItemSave As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents StartButtonItemSaveAll As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents GalleryContainerStartButtonRight As DevComponents.DotNetBar.GalleryContainer
+    Friend WithEvents ItemContainerStartButtonButtom As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents StartButtonButtomItemOption As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents StartButtonButtomItemExit As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RibbonTabHome As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents TopButtonNew As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents QatCustomizeItem1 As DevComponents.DotNetBar.QatCustomizeItem
+    Friend WithEvents StatusBar As DevComponents.DotNetBar.Bar
+    Friend WithEvents LabelStatus As DevComponents.DotNetBar.LabelItem
+    ''' <summary>
+    ''' These three status items are declared as ButtonItem, not LabelItem like LabelStatus, so code
+    ''' using them works against ButtonItem members. Changing the declared type changes which
+    ''' members that code can reach.
+    ''' </summary>
+    Friend WithEvents LabelCapsLock As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents LabelNumber As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents LabelInsert As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents SliderZoom As DevComponents.DotNetBar.SliderItem
+    Friend WithEvents StartButtonRecentDoc As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents RibbonBarInsert As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents RibbonBarFormat As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents ButtonPaste As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainerClipardBord As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ButtonCut As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonCopy As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents StartButtonItemPrint As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents StartButtonItemPrintPreview As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents StartButtonItemSaveAs As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents StartButtonItemDeleteFileFormDisk As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents TopButtonOpen As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents TopButtonSave As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents TopButtonPrint As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonInsertImage As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainerFormat As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ItemContainerFormatCombo As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ComboFontStyle As DevComponents.DotNetBar.ComboBoxItem
+    Friend WithEvents ComboFontSize As DevComponents.DotNetBar.ComboBoxItem
+    Friend WithEvents ItemContainerFormatButton As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ButtonBold As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItalic As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonUnderLine As DevComponents.DotNetBar.ButtonItem
+#Region "Windows Form Designer generated code"
+
+    ''' <summary>
+    ''' WithEvents lets event handlers attach through Handles clauses. Removing it, or renaming a
+    ''' field without updating every Handles clause and designer assignment that names it, stops the
+    ''' code compiling.
+    ''' </summary>
+    Friend WithEvents ButtonStrikoutLine As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonLeft As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonCenter As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonRight As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonBullets As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonFont As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ColorPickerFontColor As DevComponents.DotNetBar.ColorPickerDropDown
+    Friend WithEvents TopButtonUndo As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents TopButtonRedo As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RibbonPanel2 As DevComponents.DotNetBar.RibbonPanel
+    Friend WithEvents RibbonTabView As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents RibbonBarZoom As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents ButtonZoom As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonZoom25 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonZoom75 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonZoom50 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonZoom100 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonZoom150 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonZoom200 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents TextBoxZoom As DevComponents.DotNetBar.TextBoxItem
+    Friend WithEvents TabMain As DevComponents.DotNetBar.TabStrip
+    Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    ''' <summary>
+    ''' These are Windows Forms timers, so Tick runs on the UI thread and the handlers can update
+    ''' ribbon and status controls directly without marshalling.
+    ''' </summary>
+    Friend WithEvents tmrMain As System.Windows.Forms.Timer
+    Friend WithEvents tmrKeysStatus As System.Windows.Forms.Timer
+    Friend WithEvents tmrTimeAndDate As System.Windows.Forms.Timer
+    Friend WithEvents tmrChangeStatusText As System.Windows.Forms.Timer
+    Friend WithEvents FontDialog As System.Windows.Forms.FontDialog
+    Friend WithEvents ButtonFind As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonChangeStyle As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonStyleOffice2007Blue As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonStyleOffice2007Black As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonStyleOffice2007Silver As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonStyleOffice2010Blue As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonStyleOffice2010Black As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonStyleOffice2010Silver As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonStyleWin7 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonStyleVS2010 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonStyleWin8 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents SuperTooltip As DevComponents.DotNetBar.SuperTooltip
+    ''' <summary>
+    ''' Each font size entry is a separate ComboItem field, so adding or removing a size means
+    ''' adding or removing a field here as well as the item itself.
+    ''' </summary>
+    Friend WithEvents ComboFontSize1 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboFontSize2 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboFontSize3 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboFontSize4 As DevComponents.Editors.ComboItem
+#End Region
     Friend WithEvents ButtonSuperScript As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents TextBoxSuperScript As DevComponents.DotNetBar.TextBoxItem
     Friend WithEvents ButtonSubScript As DevComponents.DotNetBar.ButtonItem
