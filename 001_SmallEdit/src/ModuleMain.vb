@@ -1,7 +1,3 @@
-Imports SmallEdit.frmMain
-Imports SmallEdit.frmDoc
-Imports SmallEdit.ModuleMain
-Imports SmallEdit.frmOptions
 Imports System.Drawing.Printing
 Imports System.IO
 Module ModuleMain
@@ -64,13 +60,13 @@ Module ModuleMain
         ActiveMdiChildForm = frmMain.ActiveMdiChild
         ' Every " *" in the title is removed, not only a trailing one: "D:\a.txt *" becomes
         ' "D:\a.txt". This throws NullReferenceException when no child window is active.
-        Return ActiveMdiChildForm.Text.ToString.Replace(" *", "").Trim
+        Return ActiveMdiChildForm.Text.Replace(" *", "").Trim
     End Function
     Public Function GetActiveFileExtension() As String 'Return the active child form file extension
         ActiveMdiChildForm = frmMain.ActiveMdiChild
         ' Returns the whole lowercased title rather than only the extension. Callers test it with
         ' EndsWith, so ".RTF" and ".rtf" both match.
-        Return ActiveMdiChildForm.Text.ToString.Replace(" *", "").ToLower.Trim
+        Return ActiveMdiChildForm.Text.Replace(" *", "").ToLower.Trim
     End Function
 
     ''' <summary>
@@ -89,9 +85,6 @@ Module ModuleMain
             .Text = "未命名文件" & newFileNum
             .Show()
         End With
-
-        Static ActiveRichTextBox As RichTextBox = frmMain.ActiveMdiChild.Controls("rtxmain")
-        Static ActiveMdiChildForm As Form = frmMain.ActiveMdiChild
     End Sub
     'Description:创建一个新的编辑窗口，供用户查看或编辑。
 
@@ -402,7 +395,6 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
-                Dim TempFont As Font = Nothing
                 Dim i As Integer = start
                 Do While i <> start + length
                     ActiveRichTextBox.SelectionStart = i
@@ -444,7 +436,6 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
-                Dim TempFont As Font = Nothing
                 Dim i As Integer = start
                 Do While i <> start + length
                     ActiveRichTextBox.SelectionStart = i
@@ -486,7 +477,6 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
-                Dim TempFont As Font = Nothing
                 Dim i As Integer = start
                 Do While i <> start + length
                     ActiveRichTextBox.SelectionStart = i
@@ -528,7 +518,6 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
-                Dim TempFont As Font = Nothing
                 Dim i As Integer = start
                 Do While i <> start + length
                     ActiveRichTextBox.SelectionStart = i
@@ -574,7 +563,6 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
-                Dim TempFont As Font = Nothing
                 Dim i As Integer = start
                 Do While i <> start + length
                     ActiveRichTextBox.SelectionStart = i
@@ -598,12 +586,12 @@ Module ModuleMain
         ActiveMdiChildForm.SuspendLayout()
         ' This is created outside the Try, so a name that matches no installed family throws
         ' ArgumentException to the caller.
-        Dim style As New FontFamily(Convert.ToString(frmMain.tscmbFontStyle.SelectedItem.ToString))
+        Dim family As New FontFamily(frmMain.tscmbFontStyle.SelectedItem.ToString)
         Try
             ' Same scheme as Bold, but only the family changes; each character keeps its own size
             ' and style.
             If ActiveRichTextBox.SelectionFont IsNot Nothing And ActiveRichTextBox.SelectionFont.Size <> 13 Then
-                ActiveRichTextBox.SelectionFont = New Font(style, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
+                ActiveRichTextBox.SelectionFont = New Font(family, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
             Else
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
@@ -611,7 +599,7 @@ Module ModuleMain
                 Do While i <> start + length
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
-                    ActiveRichTextBox.SelectionFont = New Font(style, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
+                    ActiveRichTextBox.SelectionFont = New Font(family, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
                     i += 1
                 Loop
                 ActiveRichTextBox.SelectionStart = start
@@ -621,12 +609,11 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim start As Integer = ActiveRichTextBox.SelectionStart
                 Dim length As Integer = ActiveRichTextBox.SelectionLength
-                Dim TempFont As Font = Nothing
                 Dim i As Integer = start
                 Do While i <> start + length
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
-                    ActiveRichTextBox.SelectionFont = New Font(style, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
+                    ActiveRichTextBox.SelectionFont = New Font(family, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
                     i += 1
                 Loop
                 ActiveRichTextBox.SelectionStart = start

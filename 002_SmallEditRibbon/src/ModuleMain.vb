@@ -63,19 +63,19 @@ Module ModuleMain
 
     Public Function GetActiveFilePath() As String
 
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ActiveMdiChildForm = frmMain.ActiveMdiChild
         ' The window title doubles as the file path. Replace drops every " *" in it and Trim
         ' removes outer spaces, so "D:\a.txt *" gives "D:\a.txt". Also updates ActiveMdiChildForm
         ' as a side effect.
-        Return ActiveMdiChildForm.Text.ToString().Replace(" *", "").Trim()
+        Return ActiveMdiChildForm.Text.Replace(" *", "").Trim()
     End Function
 
     Public Function GetActiveFileExtension() As String
 
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ActiveMdiChildForm = frmMain.ActiveMdiChild
         ' Returns the whole lowercased title with the " *" marker removed, not just the extension;
         ' callers only test it with EndsWith. Example: "D:\Notes.RTF *" gives "d:\notes.rtf".
-        Return ActiveMdiChildForm.Text.ToString().Replace(" *", "").ToLower().Trim()
+        Return ActiveMdiChildForm.Text.Replace(" *", "").ToLower().Trim()
     End Function
 
 
@@ -85,16 +85,11 @@ Module ModuleMain
         NewForm = New frmDoc
         ' Static keeps the counter across calls for the life of the process; numbers are never
         ' reused, and the first window is 未命名文件1.
-        Static a% : a% += 1
+        Static newFileNum As Integer
+        newFileNum += 1
         NewForm.MdiParent = frmMain
-        NewForm.Text = "未命名文件" & a%
+        NewForm.Text = "未命名文件" & newFileNum
         NewForm.Show()
-        ' Static initialisers run only on the first call, so these two keep the first document's
-        ' box and form from then on.
-        Static DefaultRichTextBox As Object = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
-
-        Static DefaultForm As Object = frmMain.ActiveMdiChild
-
     End Sub
 
 
@@ -142,11 +137,6 @@ Module ModuleMain
             ' file.
             Dialog.FileName = ""
         End If
-
-
-        ' This only drops the local reference; the dialog on frmMain stays.
-        Dialog = Nothing
-
     End Sub
 
     Public Sub OpenFile(ByVal Path As String)
@@ -190,7 +180,7 @@ Module ModuleMain
         ' here expects an active MDI child; with none, ActiveMdiChild is Nothing and the lookup
         ' throws.
         ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ActiveMdiChildForm = frmMain.ActiveMdiChild
 
         Dim Dialog As SaveFileDialog = frmMain.SaveFileDialog
         Dialog.RestoreDirectory = True
@@ -227,14 +217,12 @@ Module ModuleMain
         ' A cancelled dialog leaves the document untitled and still marked as changed.
         If Not ActiveMdiChildForm.Text.StartsWith("未命名文件") Then frmDoc.CurrentFileChangedOrSaved(frmDoc.FileState.FileSaved)
         Dialog.FileName = ""
-
-        Dialog = Nothing
     End Sub
 
     '另存为
     Public Sub SaveAsFile()
         ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ActiveMdiChildForm = frmMain.ActiveMdiChild
 
         Dim Dialog As SaveFileDialog = frmMain.SaveFileDialog
         Dialog.RestoreDirectory = True
@@ -251,8 +239,6 @@ Module ModuleMain
             End If
             Dialog.FileName = ""
         End If
-
-        Dialog = Nothing
     End Sub
 
     ' 保存所有打开的文件
@@ -263,7 +249,7 @@ Module ModuleMain
             ' work on it.
             doc.Activate()
             ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
-            ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+            ActiveMdiChildForm = frmMain.ActiveMdiChild
 
             Dim Dialog As SaveFileDialog = frmMain.SaveFileDialog
             Dialog.RestoreDirectory = True
@@ -298,8 +284,6 @@ Module ModuleMain
 
             frmDoc.CurrentFileChangedOrSaved(frmDoc.FileState.FileSaved)
             Dialog.FileName = ""
-
-            Dialog = Nothing
         Next
 
     End Sub
@@ -333,11 +317,11 @@ Module ModuleMain
         ' The caller's selection is kept and put back, so copying everything leaves the caret and
         ' selection where they were.
         Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
-        Dim defaultSelectionDength As Integer = ActiveRichTextBox.SelectionLength
+        Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
         ActiveRichTextBox.SelectAll()
         ActiveRichTextBox.Copy()
         ActiveRichTextBox.SelectionStart = defaultSelectionStart
-        ActiveRichTextBox.SelectionLength = defaultSelectionDength
+        ActiveRichTextBox.SelectionLength = defaultSelectionLength
     End Sub
     Public Sub Paste()
 
@@ -370,7 +354,7 @@ Module ModuleMain
 
     Public Sub Bold()
         ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ActiveMdiChildForm = frmMain.ActiveMdiChild
 
         ActiveMdiChildForm.SuspendLayout()
         Try
@@ -401,7 +385,6 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
-                Dim oldFont As Font = Nothing
                 Dim i As Integer = defaultSelectionStart
                 ' Each character is selected alone so that SelectionFont is never Nothing and each
                 ' keeps its own name and size. Example: start 4, length 3 formats positions 4, 5
@@ -425,7 +408,7 @@ Module ModuleMain
 
     Public Sub Italic()
         ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ActiveMdiChildForm = frmMain.ActiveMdiChild
 
         ActiveMdiChildForm.SuspendLayout()
         Try
@@ -449,7 +432,6 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
-                Dim oldFont As Font = Nothing
                 Dim i As Integer = defaultSelectionStart
                 Do While i <> defaultSelectionStart + defaultSelectionLength
                     ActiveRichTextBox.SelectionStart = i
@@ -466,7 +448,7 @@ Module ModuleMain
     End Sub
     Public Sub UnderLine()
         ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ActiveMdiChildForm = frmMain.ActiveMdiChild
 
         ActiveMdiChildForm.SuspendLayout()
         Try
@@ -490,7 +472,6 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
-                Dim oldFont As Font = Nothing
                 Dim i As Integer = defaultSelectionStart
                 Do While i <> defaultSelectionStart + defaultSelectionLength
                     ActiveRichTextBox.SelectionStart = i
@@ -507,7 +488,7 @@ Module ModuleMain
     End Sub
     Public Sub StrikoutLine()
         ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ActiveMdiChildForm = frmMain.ActiveMdiChild
 
         ActiveMdiChildForm.SuspendLayout()
         Try
@@ -530,7 +511,6 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
-                Dim oldFont As Font = Nothing
                 Dim i As Integer = defaultSelectionStart
                 Do While i <> defaultSelectionStart + defaultSelectionLength
                     ActiveRichTextBox.SelectionStart = i
@@ -549,18 +529,18 @@ Module ModuleMain
     '设置富文本文件字体大小
     Public Sub ChangeFontSize()
         ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ActiveMdiChildForm = frmMain.ActiveMdiChild
 
         ActiveMdiChildForm.SuspendLayout()
 
         ' Read outside the Try, so with no item selected or a non-numeric item the exception
         ' reaches the caller.
-        Dim defaultFontSize As Single = CSng((frmMain.ComboFontSize.SelectedItem).ToString())
+        Dim size As Single = frmMain.ComboFontSize.SelectedItem.ToString
         Try
             ' Same split as in Bold: a single-font selection gets one new Font at the chosen size,
             ' and a mixed one throws here and is handled per character below.
             If Not ActiveRichTextBox.SelectionFont Is Nothing And Not ActiveRichTextBox.SelectionFont.Size = 13 Then
-                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, defaultFontSize, ActiveRichTextBox.SelectionFont.Style)
+                ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, size, ActiveRichTextBox.SelectionFont.Style)
             Else
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
@@ -569,7 +549,7 @@ Module ModuleMain
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
                     i += 1
-                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, defaultFontSize, ActiveRichTextBox.SelectionFont.Style)
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, size, ActiveRichTextBox.SelectionFont.Style)
                 Loop
                 ActiveRichTextBox.SelectionStart = defaultSelectionStart
                 ActiveRichTextBox.SelectionLength = defaultSelectionLength
@@ -578,13 +558,12 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
-                Dim oldFont As Font = Nothing
                 Dim i As Integer = defaultSelectionStart
                 Do While i <> defaultSelectionStart + defaultSelectionLength
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
                     i += 1
-                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, defaultFontSize, ActiveRichTextBox.SelectionFont.Style)
+                    ActiveRichTextBox.SelectionFont = New Font(ActiveRichTextBox.SelectionFont.Name, size, ActiveRichTextBox.SelectionFont.Style)
                 Loop
                 ActiveRichTextBox.SelectionStart = defaultSelectionStart
                 ActiveRichTextBox.SelectionLength = defaultSelectionLength
@@ -596,16 +575,16 @@ Module ModuleMain
     '设置富文本文件字体
     Public Sub ChangeFontStyle()
         ActiveRichTextBox = DirectCast(frmMain.ActiveMdiChild.Controls("rtxmain"), RichTextBox)
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ActiveMdiChildForm = frmMain.ActiveMdiChild
 
         ActiveMdiChildForm.SuspendLayout()
         ' Also outside the Try; a name that is not an installed font family makes the FontFamily
         ' constructor throw.
-        Dim defaultFontStyle As FontFamily = New FontFamily(Convert.ToString((frmMain.ComboFontStyle.SelectedItem).ToString()))
+        Dim family As New FontFamily(frmMain.ComboFontStyle.SelectedItem.ToString)
 
         Try
             If Not ActiveRichTextBox.SelectionFont Is Nothing And Not ActiveRichTextBox.SelectionFont.Size = 13 Then
-                ActiveRichTextBox.SelectionFont = New Font(defaultFontStyle, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
+                ActiveRichTextBox.SelectionFont = New Font(family, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
             Else
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
@@ -613,7 +592,7 @@ Module ModuleMain
                 Do While i <> defaultSelectionStart + defaultSelectionLength
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
-                    ActiveRichTextBox.SelectionFont = New Font(defaultFontStyle, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
+                    ActiveRichTextBox.SelectionFont = New Font(family, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
                     i += 1
                 Loop
                 ActiveRichTextBox.SelectionStart = defaultSelectionStart
@@ -623,12 +602,11 @@ Module ModuleMain
             If TypeOf ex Is NullReferenceException Then
                 Dim defaultSelectionStart As Integer = ActiveRichTextBox.SelectionStart
                 Dim defaultSelectionLength As Integer = ActiveRichTextBox.SelectionLength
-                Dim oldFont As Font = Nothing
                 Dim i As Integer = defaultSelectionStart
                 Do While i <> defaultSelectionStart + defaultSelectionLength
                     ActiveRichTextBox.SelectionStart = i
                     ActiveRichTextBox.SelectionLength = 1
-                    ActiveRichTextBox.SelectionFont = New Font(defaultFontStyle, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
+                    ActiveRichTextBox.SelectionFont = New Font(family, ActiveRichTextBox.SelectionFont.Size, ActiveRichTextBox.SelectionFont.Style)
                     i += 1
                 Loop
                 ActiveRichTextBox.SelectionStart = defaultSelectionStart
@@ -782,14 +760,12 @@ Module ModuleMain
         Clipboard.SetDataObject(oldData, True)
         ' Releases the picture file that FromFile holds open.
         If Image IsNot Nothing Then Image.Dispose()
-
-        Dialog = Nothing
     End Sub
 
     ' 删除文件
     Public Sub DeleteFileFormDisk()
         ' 读取注册表确定删除方式
-        ActiveMdiChildForm = DirectCast(frmMain, Form).ActiveMdiChild
+        ActiveMdiChildForm = frmMain.ActiveMdiChild
         Dim Path As String = GetActiveFilePath()
         ' Untitled windows have no file on disk to delete.
         If Not Path.StartsWith("未命名文件") Then

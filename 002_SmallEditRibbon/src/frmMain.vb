@@ -111,10 +111,8 @@ Partial Public Class frmMain
         ' With no active document there is no selection to colour.
         If Me.ActiveMdiChild Is Nothing Then Exit Sub
         ActiveRichTextBox = Me.ActiveMdiChild.Controls.Item("rtxmain")
-        ' A default Color equals Color.Empty, so when no colour is picked the selection is left
-        ' unchanged.
-        Dim errcol As System.Drawing.Color
-        If ColorPickerFontColor.SelectedColor <> errcol Then
+        ' When no colour is picked (Color.Empty) the selection is left unchanged.
+        If ColorPickerFontColor.SelectedColor <> Color.Empty Then
             ActiveRichTextBox.SelectionColor = ColorPickerFontColor.SelectedColor
         Else
             Exit Sub

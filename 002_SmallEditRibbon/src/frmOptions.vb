@@ -20,10 +20,8 @@ Public Class frmOptions
         Next
 
         '窗口透明度
-        Dim opactiy As Double
         ' "/" is floating division here, so a track value of 75 gives opacity 0.75.
-        opactiy = trbOpacity.Value / 100
-        frmMain.Opacity = opactiy
+        frmMain.Opacity = trbOpacity.Value / 100
 
         '外观样式
         If rdoStyleOffice2003.Checked = True Then
