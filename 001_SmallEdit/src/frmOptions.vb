@@ -12,10 +12,10 @@ Public Class frmOptions
         End If
         Me.TopMost = chkTopMostForm.Checked
         frmMain.TopMost = chkTopMostForm.Checked
-        For Each _form In frmMain.MdiChildren
+        For Each doc In frmMain.MdiChildren
             ' Each MDI child must contain a RichTextBox under the key "rtxmain". A missing key
             ' gives Nothing, and another control type makes DirectCast throw.
-            DirectCast(_form.Controls("rtxmain"), System.Windows.Forms.RichTextBox).WordWrap = chkWordWrap.Checked
+            DirectCast(doc.Controls("rtxmain"), System.Windows.Forms.RichTextBox).WordWrap = chkWordWrap.Checked
         Next
         ' "/" yields a Double, so a value of 85 becomes 0.85.
         frmMain.Opacity = (trbOpacity.Value / 100)
@@ -80,7 +80,7 @@ Public Class frmOptions
     ''' </summary>
     Private Sub frmOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' GetValue returns Nothing when the value is absent, and Nothing converts to False here.
-        Dim EditStyle As Boolean = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "TopMostForm", Nothing)
+        Dim TopMostForm As Boolean = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "TopMostForm", Nothing)
         Dim WordWrap As Boolean = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "WordWrap", Nothing)
         Dim Style As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "Style", Nothing)
         Dim NewFileWhenStart As Boolean = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "NewFileWhenStart", Nothing)
@@ -90,9 +90,9 @@ Public Class frmOptions
         Dim FileVolumeLabel As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileVolumeLabel", Nothing)
         Dim FileOpenStyle As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyle", Nothing)
         Dim FileOpenStyleException As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", Nothing)
-        If EditStyle = True Or WordWrap = True Or NewFileWhenStart = True Or DelectFileTo <> Nothing Or FileToopTips <> Nothing Or FileIconStyle <> Nothing Or FileVolumeLabel <> Nothing Or FileOpenStyle <> Nothing Or FileOpenStyleException <> Nothing Then
-            Dim file_open_style_exception_split As String() = If(FileOpenStyleException, "").Split("|")
-            chkTopMostForm.Checked = EditStyle
+        If TopMostForm = True Or WordWrap = True Or NewFileWhenStart = True Or DelectFileTo <> Nothing Or FileToopTips <> Nothing Or FileIconStyle <> Nothing Or FileVolumeLabel <> Nothing Or FileOpenStyle <> Nothing Or FileOpenStyleException <> Nothing Then
+            Dim FileOpenStyleExceptionList As String() = If(FileOpenStyleException, "").Split("|")
+            chkTopMostForm.Checked = TopMostForm
             chkWordWrap.Checked = WordWrap
             chkNewFileWhenStart.Checked = NewFileWhenStart
             ' Booleans are stored as the strings "True"/"False" and converted back implicitly; an
@@ -139,10 +139,10 @@ Public Class frmOptions
             lstFileOpenStyleException.Items.Clear()
             ' "NoException" is written by the delete handler when the last extension is removed.
             If Not FileOpenStyleException = "NoException" Then
-                For Each _split In file_open_style_exception_split
+                For Each Extension In FileOpenStyleExceptionList
                     ' Doubled separators split into empty strings; they are skipped here.
-                    If Not _split = Nothing And Not _split = "" Then
-                        lstFileOpenStyleException.Items.Add(_split)
+                    If Not Extension = Nothing And Not Extension = "" Then
+                        lstFileOpenStyleException.Items.Add(Extension)
                     End If
                 Next
             End If
@@ -165,31 +165,31 @@ Public Class frmOptions
     Private Sub btnFileOpenStyleAddException_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFileOpenStyleAddException.Click
         ' Sized to Count+1 before the Add, so after the Add it holds exactly every item with no
         ' empty slot.
-        Dim lst_items_str(lstFileOpenStyleException.Items.Count) As String
-        Dim str_set As String = Nothing
-        Dim str_int As Integer
+        Dim items(lstFileOpenStyleException.Items.Count) As String
+        Dim exceptionList As String = Nothing
+        Dim index As Integer
         ' Accepts text that starts with "." and has no other ".": ".rtf" passes, while "rtf" and
         ' ".tar.gz" are rejected.
         If txtFileOpenStyleException.Text.StartsWith(".") AndAlso txtFileOpenStyleException.Text.IndexOf(".", 1) = -1 Then
             lstFileOpenStyleException.Items.Add(txtFileOpenStyleException.Text)
-            lstFileOpenStyleException.Items.CopyTo(lst_items_str, 0)
-            For Each _items In lst_items_str
-                If str_int = lst_items_str.Length - 1 Then
-                    str_set = str_set & "|" & _items
-                ElseIf str_int = 0 Then
-                    str_set = str_set & _items & "|"
+            lstFileOpenStyleException.Items.CopyTo(items, 0)
+            For Each item In items
+                If index = items.Length - 1 Then
+                    exceptionList = exceptionList & "|" & item
+                ElseIf index = 0 Then
+                    exceptionList = exceptionList & item & "|"
                 Else
-                    str_set = str_set & "|" & _items & "|"
+                    exceptionList = exceptionList & "|" & item & "|"
                 End If
-                str_int = str_int + 1
+                index = index + 1
             Next
             ' The "|||" marks the end so Remove can cut it off. Items ".a", ".b" build
             ' ".a||.b|||", which is saved as ".a||.b". A single ".a" builds "|.a|||", which is
             ' saved as "|.a".
-            str_set = str_set & "|||"
+            exceptionList = exceptionList & "|||"
 
             txtFileOpenStyleException.Text = ""
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", str_set.Remove(str_set.IndexOf("|||")), Microsoft.Win32.RegistryValueKind.String)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", exceptionList.Remove(exceptionList.IndexOf("|||")), Microsoft.Win32.RegistryValueKind.String)
         Else
             MessageBox.Show("文件格式语法错误,请重新输入。", "错误", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             txtFileOpenStyleException.Text = ""
@@ -206,24 +206,24 @@ Public Class frmOptions
         ' Sized after the removal, so the last slot stays Nothing. That slot yields the trailing
         ' "|", which with the line below forms the "|||" cut point. For example, ".a", ".b" give
         ' ".a||.b|||", saved as ".a||.b".
-        Dim lst_items_str(lstFileOpenStyleException.Items.Count) As String
-        Dim str_int As Integer
-        Dim str_set As String = Nothing
-        lstFileOpenStyleException.Items.CopyTo(lst_items_str, 0)
+        Dim items(lstFileOpenStyleException.Items.Count) As String
+        Dim index As Integer
+        Dim exceptionList As String = Nothing
+        lstFileOpenStyleException.Items.CopyTo(items, 0)
         ' Slot 0 is Nothing only when the list is now empty.
-        If lst_items_str(0) <> Nothing Then
-            For Each _items In lst_items_str
-                If str_int = lst_items_str.Length - 1 Then
-                    str_set = str_set & "|" & _items
-                ElseIf str_int = 0 Then
-                    str_set = str_set & _items & "|"
+        If items(0) <> Nothing Then
+            For Each item In items
+                If index = items.Length - 1 Then
+                    exceptionList = exceptionList & "|" & item
+                ElseIf index = 0 Then
+                    exceptionList = exceptionList & item & "|"
                 Else
-                    str_set = str_set & "|" & _items & "|"
+                    exceptionList = exceptionList & "|" & item & "|"
                 End If
-                str_int = str_int + 1
+                index = index + 1
             Next
-            str_set = str_set & "|"
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", str_set.Remove(str_set.IndexOf("|||")), Microsoft.Win32.RegistryValueKind.String)
+            exceptionList = exceptionList & "|"
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", exceptionList.Remove(exceptionList.IndexOf("|||")), Microsoft.Win32.RegistryValueKind.String)
         Else
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SmallEdit\Options", "FileOpenStyleException", "NoException", Microsoft.Win32.RegistryValueKind.String)
         End If

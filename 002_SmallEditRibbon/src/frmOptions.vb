@@ -11,11 +11,11 @@ Public Class frmOptions
         '窗体一直最前,自动换行应用功能
         Me.TopMost = Me.chkTopMostForm.Checked
         frmMain.TopMost = Me.chkTopMostForm.Checked
-        Dim newForm As Form
-        For Each newForm In frmMain.MdiChildren
+        Dim doc As Form
+        For Each doc In frmMain.MdiChildren
             Dim rtxMain As RichTextBox
             ' ControlCollection finds controls by Name without regard to case.
-            rtxMain = newForm.Controls.Item("rtxmain")
+            rtxMain = doc.Controls.Item("rtxmain")
             rtxMain.WordWrap = Me.chkWordWrap.Checked
         Next
 
@@ -132,7 +132,7 @@ Public Class frmOptions
                     rdoStyleRibbon.Checked = False
             End Select
 
-            'DelectFilrTo
+            'DelectFileTo
             Select Case varDelectFileTo
                 Case "RecycleBin"
                     rdoDelectFileRecycleBin.Checked = True
@@ -171,12 +171,12 @@ Public Class frmOptions
             ' "NoException" is written when the last extension is deleted and stands for an empty
             ' list.
             If varFileOpenStyleException <> "NoException" Then
-                Dim varTemp As String
-                For Each varTemp In varOpenStyleExceptionList
+                Dim varExtension As String
+                For Each varExtension In varOpenStyleExceptionList
                     ' The doubled "||" separators and a leading "|" split into empty pieces, which
                     ' are skipped here.
-                    If varTemp <> Nothing And varTemp <> "" Then
-                        lstFileOpenStyleException.Items.Add(varTemp)
+                    If varExtension <> Nothing And varExtension <> "" Then
+                        lstFileOpenStyleException.Items.Add(varExtension)
                     End If
                 Next
             End If
@@ -203,19 +203,19 @@ Public Class frmOptions
         Dim X As Integer
         ' The upper bound is taken before the Add below, so after adding the array has exactly one
         ' slot per item.
-        Dim varTemp(lstFileOpenStyleException.Items.Count) As String
+        Dim varItems(lstFileOpenStyleException.Items.Count) As String
         Dim varOpenStyleExceptionAdd As String = Nothing
         ' Accepts text that starts with "." and has no other dot: ".rtf" passes, while "rtf" and
         ' ".tar.gz" are rejected.
         If txtFileOpenStyleException.Text.IndexOf(".", 1) = -1 And txtFileOpenStyleException.Text.StartsWith(".") = True Then
             lstFileOpenStyleException.Items.Add(txtFileOpenStyleException.Text)
-            lstFileOpenStyleException.Items.CopyTo(varTemp, 0)
+            lstFileOpenStyleException.Items.CopyTo(varItems, 0)
             Dim varItem As String
-            For Each varItem In varTemp
+            For Each varItem In varItems
                 ' Each item gets a pipe on its inner side, so neighbours end up split by "||".
                 ' With ".rtf" and ".doc" this builds ".rtf|" then "|.doc"; a single item takes the
                 ' last branch and gives "|.rtf".
-                If X = varTemp.Length - 1 Then
+                If X = varItems.Length - 1 Then
                     varOpenStyleExceptionAdd &= "|" & varItem
                 ElseIf X = 0 Then
                     varOpenStyleExceptionAdd &= varItem & "|"
@@ -244,15 +244,15 @@ Public Class frmOptions
         ' Sized one past the remaining count, so the last slot stays Nothing. The loop turns it
         ' into a trailing "|", which joins the "|" added after the loop to form the "|||" end
         ' marker. Remaining ".a" and ".b" are stored as ".a||.b".
-        Dim varTemp(lstFileOpenStyleException.Items.Count) As String
+        Dim varItems(lstFileOpenStyleException.Items.Count) As String
         Dim X As Integer
         Dim varOpenStyleExceptionDel As String = Nothing
-        lstFileOpenStyleException.Items.CopyTo(varTemp, 0)
+        lstFileOpenStyleException.Items.CopyTo(varItems, 0)
         ' An empty first slot means the list is now empty, which is stored as "NoException".
-        If varTemp(0) IsNot Nothing Then
+        If varItems(0) IsNot Nothing Then
             Dim varItem As String
-            For Each varItem In varTemp
-                If X = varTemp.Length - 1 Then
+            For Each varItem In varItems
+                If X = varItems.Length - 1 Then
                     varOpenStyleExceptionDel &= "|" & varItem
                 ElseIf X = 0 Then
                     varOpenStyleExceptionDel &= varItem & "|"
